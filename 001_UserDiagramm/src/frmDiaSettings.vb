@@ -1,0 +1,3 @@
+Partial Class frmDiaSettings
+
+End Class
