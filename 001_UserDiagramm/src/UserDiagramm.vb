@@ -138,6 +138,8 @@ Partial Public Class UserDiagramm
             Raute
             Dreieck
             KeinSymbol
+            None
+            nenn
         End Enum
 
         Public Enum m_Typ
@@ -473,6 +475,111 @@ Partial Public Class UserDiagramm
         Next
         Return maxbre
     End Function
+
+    ''' <summary>
+    ''' The defaults of InitSetting are set at creation, so a chart painted before its form calls
+    ''' SetSetting still has a drawable range.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+        InitSetting()
+    End Sub
+
+    ''' <summary>
+    ''' Called by Zeichnen on every paint: sets the font and the plot area pxa..pxe, pya..pye (and
+    ''' pxy), then draws background, grid with labels, ticks, frame, title and axis names. The x
+    ''' labels sit below the plot, or above it with xOben. Data drawn afterwards is clipped to the
+    ''' plot area.
+    ''' </summary>
+    Private Sub Init()
+        Dim fh, lw As Single
+        Dim k, n As Integer
+        Dim v, p As Single
+        Dim s As String
+        Dim sz As SizeF
+        Dim grid As New Pen(Color.LightGray)
+        Dim txt As New SolidBrush(Color.Black)
+
+        fnt = Me.Font
+        fh = fnt.Height
+        gr.ResetClip()
+        gr.Clear(Me.BackColor)
+        ' The widest y label decides the left margin.
+        lw = Math.Max(gr.MeasureString(ya.ToString(yFormat), fnt).Width, gr.MeasureString(ye.ToString(yFormat), fnt).Width)
+        pxa = lw + 10
+        pxe = br - 25
+        If xOben Then
+            pya = 4 * fh + 6
+            pye = ho - 2 * fh - 6
+        Else
+            pya = 3 * fh
+            pye = ho - 3 * fh - 6
+        End If
+        pxy = New RectangleF(pxa, pya, pxe - pxa, pye - pya)
+        gr.FillRectangle(New SolidBrush(Color.White), pxy)
+
+        ' x grid with labels every dx, ticks every dxx
+        If dx > 0 Then
+            n = CInt(Math.Floor((xe - xa) / dx + 0.001))
+            For k = 0 To n
+                v = xa + k * dx
+                p = XtoP(v)
+                gr.DrawLine(grid, p, pya, p, pye)
+                s = v.ToString(xFormat)
+                sz = gr.MeasureString(s, fnt)
+                If xOben Then
+                    gr.DrawString(s, fnt, txt, p - sz.Width / 2, pya - fh - 4)
+                Else
+                    gr.DrawString(s, fnt, txt, p - sz.Width / 2, pye + 4)
+                End If
+            Next
+        End If
+        If dxx > 0 Then
+            n = CInt(Math.Floor((xe - xa) / dxx + 0.001))
+            For k = 0 To n
+                p = XtoP(xa + k * dxx)
+                If xOben Then
+                    gr.DrawLine(Pens.Black, p, pya, p, pya + 4)
+                Else
+                    gr.DrawLine(Pens.Black, p, pye - 4, p, pye)
+                End If
+            Next
+        End If
+        ' y grid with labels every dy, ticks every dyy
+        If dy > 0 Then
+            n = CInt(Math.Floor((ye - ya) / dy + 0.001))
+            For k = 0 To n
+                v = ya + k * dy
+                p = YtoP(v)
+                gr.DrawLine(grid, pxa, p, pxe, p)
+                s = v.ToString(yFormat)
+                sz = gr.MeasureString(s, fnt)
+                gr.DrawString(s, fnt, txt, pxa - sz.Width - 4, p - sz.Height / 2)
+            Next
+        End If
+        If dyy > 0 Then
+            n = CInt(Math.Floor((ye - ya) / dyy + 0.001))
+            For k = 0 To n
+                p = YtoP(ya + k * dyy)
+                gr.DrawLine(Pens.Black, pxa, p, pxa + 4, p)
+            Next
+        End If
+        gr.DrawRectangle(Pens.Black, pxa, pya, pxe - pxa, pye - pya)
+
+        ' Title at the top, axis names beside their labels
+        Dim tf As New Font(fnt.FontFamily, fnt.Size * 1.3F, FontStyle.Bold)
+        sz = gr.MeasureString(Ueberschrift, tf)
+        gr.DrawString(Ueberschrift, tf, txt, (br - sz.Width) / 2, 2)
+        sz = gr.MeasureString(xAchse, fnt)
+        If xOben Then
+            gr.DrawString(xAchse, fnt, txt, (pxa + pxe - sz.Width) / 2, pya - 2 * fh - 4)
+            gr.DrawString(yAchse, fnt, txt, 4, pye + 4)
+        Else
+            gr.DrawString(xAchse, fnt, txt, (pxa + pxe - sz.Width) / 2, pye + fh + 6)
+            gr.DrawString(yAchse, fnt, txt, 4, pya - fh - 4)
+        End If
+        gr.SetClip(New RectangleF(pxa, pya, pxe - pxa + 1, pye - pya + 1))
+    End Sub
 
     Private Sub InitSetting()
         Ueberschrift = "Überschrift"

@@ -246,6 +246,7 @@ Partial Class frmFlightplan
         Me.dgvFPL.ContextMenuStrip = Me.ContextMenuStripFPL
         Me.dgvFPL.Location = New System.Drawing.Point(2, 356)
         Me.dgvFPL.Name = "dgvFPL"
+        Me.dgvFPL.AllowUserToAddRows = False
         Me.dgvFPL.Size = New System.Drawing.Size(864, 287)
         Me.dgvFPL.TabIndex = 14
         '

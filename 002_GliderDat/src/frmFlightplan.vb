@@ -146,8 +146,8 @@ Public Class frmFlightplan
         dgvFPL.RowCount = 2
         dgvFPL.Rows(0).Cells(4).Value = 1000
 
-        ' args(1) is read unconditionally, so args needs at least two entries.
-        If args(1) = "Flightplanner" Then
+        ' Without arguments args may hold a single entry.
+        If args.Length > 1 AndAlso args(1) = "Flightplanner" Then
             Dim s As String = args(2)
             Dim k As Integer
             If args.Length > 3 Then
@@ -1066,12 +1066,13 @@ Anfügen:
 
 #Region "Clear"
     ''' <summary>
-    ''' Leaves one empty row, so there is no start height until one is entered.
+    ''' Leaves an empty start row and the totals row, so there is no start height until one is
+    ''' entered.
     ''' </summary>
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
         With dgvFPL
             .Rows.Clear()
-            .Rows.Add()
+            .Rows.Add(2)
         End With
         picFPL.Invalidate()
     End Sub

@@ -1,0 +1,24 @@
+''' <summary>
+''' Shows the product name, file version and folder that GetInfo gives.
+''' </summary>
+Public Class frmInfo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblInfo As New Label
+
+    Private Sub frmInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim GliderDat, Dateiversion, Ort As String
+        GliderDat = ""
+        Dateiversion = ""
+        Ort = ""
+        GetInfo(GliderDat, Dateiversion, Ort)
+        Me.Name = "frmInfo"
+        Me.Text = "Info"
+        Me.ClientSize = New Size(420, 90)
+        lblInfo.Dock = DockStyle.Fill
+        lblInfo.Padding = New Padding(10)
+        lblInfo.Text = GliderDat & vbCrLf & "Version " & Dateiversion & vbCrLf & Ort
+        Me.Controls.Add(lblInfo)
+    End Sub
+
+End Class
