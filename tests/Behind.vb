@@ -104,6 +104,19 @@ Public Module Behind
         Return seen
     End Function
 
+    ''' <summary>Raises a control's Click as a mouse click does.</summary>
+    Public Sub Clicked(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", Hidden).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Types a value into a grid cell and ends the edit.</summary>
+    Public Sub Typed(ByVal dgv As DataGridView, ByVal row As Integer, ByVal col As Integer, ByVal text As String)
+        dgv.CurrentCell = dgv.Rows(row).Cells(col)
+        dgv.BeginEdit(True)
+        dgv.EditingControl.Text = text
+        dgv.EndEdit()
+    End Sub
+
     ''' <summary>Paints a chart into a bitmap the way its Paint event does.</summary>
     Public Function Painted(ByVal dia As UserDiagramm.UserDiagramm) As Bitmap
         Dim bmp As New Bitmap(dia.Width, dia.Height)
