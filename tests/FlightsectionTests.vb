@@ -62,6 +62,7 @@ Public Class FlightsectionTests
                    "LCONFPLThermalsTemp=20", "LCONFPLThermalsDew=11.8", "LCONFPLThermalsStrength=9",
                    "LCONFPLName=Unknown", "LCONFPLWater=50"})
                f.coBallast.Text = "75"
+               frmFlightplan.clsFPL_IGC.Thermikstaerke = "Strong"
                f.FPL_IGC.LoadDatei(file)
                Assert.Equal("1500", f.dgvFPL.Rows(0).Cells(4).Value)
                Assert.Equal("Leg1", f.dgvFPL.Rows(1).Cells(0).Value)
@@ -72,8 +73,8 @@ Public Class FlightsectionTests
                ' (200 + 600) / 2 + 2/3 × 1000 = 1066.7 gives 1100.
                Assert.Equal("1100", f.coFL.Text)
                Assert.Equal("75", f.coBallast.Text)
-               ' Unknown thermal strength suggests 0.5.
-               Assert.Equal("0.5", f.dgvFPL.Rows(1).Cells(6).Value)
+               ' An unknown thermal strength keeps the label before it.
+               Assert.Equal("3", f.dgvFPL.Rows(1).Cells(6).Value)
                Assert.Equal("Hills", frmFlightplan.clsFPL_IGC.Scenery)
            End Sub)
     End Sub
