@@ -242,6 +242,18 @@ Public Class ChartTests
     End Sub
 
     <Fact>
+    Public Sub ManualNextToTheProgramNamesEveryMenuEntry()
+        Dim file As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ShowGliderDatManual.pdf")
+        Dim text As String = IO.File.ReadAllText(file).Replace("\(", "(").Replace("\)", ")")
+        Assert.StartsWith("%PDF-", text)
+        Dim m As New Main
+        Dim items = m.MenuStripGliderDat.Items.OfType(Of ToolStripMenuItem)().SelectMany(Function(i) {i}.Concat(i.DropDownItems.OfType(Of ToolStripMenuItem)()))
+        For Each item As ToolStripMenuItem In items
+            Assert.Contains(item.Text, text)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub InfoShowsProgramData()
         Ui(Sub()
                Dim m As Main = Start()

@@ -4,7 +4,14 @@
 Public Class frmInfo
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents lblInfo As New Label
+    Friend WithEvents lblInfo As New Label With {.Dock = DockStyle.Fill, .Padding = New Padding(10)}
+
+    Public Sub New()
+        Me.Name = "frmInfo"
+        Me.Text = "Info"
+        Me.ClientSize = New Size(420, 90)
+        Me.Controls.Add(lblInfo)
+    End Sub
 
     Private Sub frmInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim GliderDat, Dateiversion, Ort As String
@@ -12,13 +19,7 @@ Public Class frmInfo
         Dateiversion = ""
         Ort = ""
         GetInfo(GliderDat, Dateiversion, Ort)
-        Me.Name = "frmInfo"
-        Me.Text = "Info"
-        Me.ClientSize = New Size(420, 90)
-        lblInfo.Dock = DockStyle.Fill
-        lblInfo.Padding = New Padding(10)
         lblInfo.Text = GliderDat & vbCrLf & "Version " & Dateiversion & vbCrLf & Ort
-        Me.Controls.Add(lblInfo)
     End Sub
 
 End Class
