@@ -22,6 +22,16 @@ Public Class ChartControlTests
         Return ds
     End Function
 
+    ''' <summary>A chart filling a shown form.</summary>
+    Private Shared Function Hosted() As UserDiagramm.UserDiagramm
+        Dim f As New Form With {.Width = 600, .Height = 450}
+        Dim dia As New UserDiagramm.UserDiagramm With {.Dock = DockStyle.Fill}
+        f.Controls.Add(dia)
+        f.Show()
+        dia.SetSetting(Settings(False))
+        Return dia
+    End Function
+
     <Fact>
     Public Sub PaintDrawsFrameGridTitleAndLabelsBelow()
         Dim dia As New UserDiagramm.UserDiagramm
@@ -107,11 +117,7 @@ Public Class ChartControlTests
     <Fact>
     Public Sub SettingsDialogChangesTitleAndRange()
         Ui(Sub()
-               Dim f As New Form With {.Width = 600, .Height = 450}
-               Dim dia As New UserDiagramm.UserDiagramm With {.Dock = DockStyle.Fill}
-               f.Controls.Add(dia)
-               f.Show()
-               dia.SetSetting(Settings(False))
+               Dim dia As UserDiagramm.UserDiagramm = Hosted()
                Dim raised As Boolean
                AddHandler dia.SettingChanged, Sub() raised = True
                Answering(Sub() dia.SettingsToolStripMenuItem.PerformClick(),
@@ -124,18 +130,14 @@ Public Class ChartControlTests
                Assert.True(raised)
                Assert.Equal("New", dia.GetSetting().Ueberschrift)
                Assert.Equal(250.0F, dia.GetSetting().xe)
-               f.Close()
+               dia.FindForm().Close()
            End Sub)
     End Sub
 
     <Fact>
     Public Sub LegendDragStaysInsidePlotArea()
         Ui(Sub()
-               Dim f As New Form With {.Width = 600, .Height = 450}
-               Dim dia As New UserDiagramm.UserDiagramm With {.Dock = DockStyle.Fill}
-               f.Controls.Add(dia)
-               f.Show()
-               dia.SetSetting(Settings(False))
+               Dim dia As UserDiagramm.UserDiagramm = Hosted()
                Dim leg As UserDiagramm.UserDiagramm.Legende = dia.NewLegende(Color.Yellow, 0, 0)
                leg.Eintrag(Color.Red, 2, Drawing2D.DashStyle.Solid, "Curve")
                Painted(dia)
@@ -151,7 +153,7 @@ Public Class ChartControlTests
                Painted(dia)
                Assert.True(leg.x + leg.w <= dia.pxy.Right + 1)
                Assert.False(leg.Aktiv)
-               f.Close()
+               dia.FindForm().Close()
            End Sub)
     End Sub
 
