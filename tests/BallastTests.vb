@@ -108,6 +108,23 @@ Public Class BallastTests
     End Sub
 
     <Fact>
+    Public Sub ResearchPercentChartStepFollowsItsSpan()
+        Ui(Sub()
+               Dim m As Main = Start()
+               Curves(1).Plane = Planes(2)
+               Curves(1).FL = 1000
+               m.BallastResearchToolStripMenuItem.PerformClick()
+               Dim f As frmBallastResearch = Child(Of frmBallastResearch)(m)
+               f.txtR0.Text = "150"
+               f.btnCalculate.PerformClick()
+               f.optVPr.Checked = True
+               ' Vavg falls to 86 % of its maximum: a span of 11 to 20 % gets 2 % steps.
+               Assert.InRange(Points(f.UserDia, 0).Min(Function(q) q.Y), 80, 89)
+               Assert.Equal(2.0F, f.UserDia.dy)
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ResearchRejectsBankOutsideTwentyToSeventy()
         Ui(Sub()
                Dim m As Main = Start()

@@ -104,6 +104,18 @@ Public Module Behind
         Return seen
     End Function
 
+    ''' <summary>Answers Mono's file dialog with a file name and its Save or Open button.</summary>
+    Public Function FileAnswer(ByVal file As String) As Action(Of Form)
+        Return Sub(dlg)
+                   For Each c As Control In dlg.Controls
+                       If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = file
+                   Next
+                   For Each c As Control In dlg.Controls
+                       If TypeOf c Is Button AndAlso (c.Text = "Save" OrElse c.Text = "Open") Then CType(c, Button).PerformClick()
+                   Next
+               End Sub
+    End Function
+
     ''' <summary>Raises a control's Click as a mouse click does.</summary>
     Public Sub Clicked(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", Hidden).Invoke(c, {EventArgs.Empty})

@@ -77,6 +77,27 @@ Public Class FlightplanTests
     End Sub
 
     <Fact>
+    Public Sub TurnpointOneKeepsItsPlaceInTwelvePointTasks()
+        Ui(Sub()
+               ' Start 20 km east, 30 km north; every turnpoint after it 10 km further north.
+               Dim file As String = TaskFile()
+               Dim lines As List(Of String) = IO.File.ReadAllLines(file).Where(Function(l) Not l.StartsWith("TP") AndAlso Not l.StartsWith("Count=")).ToList()
+               Dim tps As New List(Of String) From {"Count=12", "TPPosX0=0", "TPPosY0=0", "TPPosZ0=250", "TPHeight1=5000"}
+               For i As Integer = 1 To 11
+                   tps.AddRange({"TPPosX" & i & "=20000", "TPPosY" & i & "=" & (20000 + 10000 * i), "TPPosZ" & i & "=300"})
+               Next
+               lines.InsertRange(4, tps)
+               IO.File.WriteAllLines(file, lines)
+               Dim m As Main = Start({"GliderDat.exe", "Flightplanner", file})
+               m.FlightPlanToolStripMenuItem.PerformClick()
+               Dim f As frmFlightplan = Child(Of frmFlightplan)(m)
+               Assert.Equal({"10", "360"}, {Cell(f, 1, 3), Cell(f, 1, 5)})
+               Answering(Sub() f.btnLoadFile.PerformClick(), FileAnswer(file))
+               Assert.Equal({"10", "360"}, {Cell(f, 1, 3), Cell(f, 1, 5)})
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CalculateFillsRowsAndTotal()
         Ui(Sub()
                Dim m As Main = Nothing
@@ -199,6 +220,25 @@ Public Class FlightplanTests
            End Sub)
     End Sub
 
+    <Fact>
+    Public Sub VariantBringsBackItsTaskWeather()
+        Ui(Sub()
+               Dim m As Main = Nothing
+               Dim f As frmFlightplan = Planner(m)
+               f.btnAddVariants.PerformClick()
+               ' Another task: base (24 - 8) × 125 = 2000 m, strong thermals.
+               Dim other As String = TaskFile()
+               IO.File.WriteAllLines(other, IO.File.ReadAllLines(other).Select(Function(l) If(l = "ThermalsDew=10", "ThermalsDew=8", If(l = "ThermalsStrength=2", "ThermalsStrength=3", l))))
+               Answering(Sub() f.btnLoadFile.PerformClick(), FileAnswer(other))
+               Assert.Equal("Strong", Weather(f)("lblThermalStrength"))
+               f.liVariants.SelectedIndex = 0
+               Clicked(f.liVariants)
+               Dim shown As Dictionary(Of String, String) = Weather(f)
+               Assert.Equal("1750 m", shown("lblWolkenbasis"))
+               Assert.Equal("Moderate", shown("lblThermalStrength"))
+           End Sub)
+    End Sub
+
     ''' <summary>Lift data of a 4 m/s thermal, 200 m wide, in row 1.</summary>
     Private Shared Sub Lift(ByVal f As frmFlightplan)
         f.dgvFPL.Rows(1).Cells(16).Value = 4
@@ -240,23 +280,32 @@ Public Class FlightplanTests
                Assert.Equal(best.Y, CSng(Cell(f, 3, 14)), 1)
                Assert.True(f.UserDia.Visible)
                Assert.Equal("Average Speed", f.UserDia.Ueberschrift)
+               ' Vavg spans about 89 to 133 km/h: over 30 km/h the ticks are 5 km/h apart.
+               Assert.InRange(pts.Max(Function(q) q.Y) - pts.Min(Function(q) q.Y), 30, 60)
+               Assert.Equal(5.0F, f.UserDia.dy)
                Painted(f.UserDia)
            End Sub)
     End Sub
+
+    ''' <summary>The labels that Task Data shows.</summary>
+    Private Shared Function Weather(ByVal f As frmFlightplan) As Dictionary(Of String, String)
+        Dim shown As New Dictionary(Of String, String)
+        Answering(Sub() f.btnTaskData.PerformClick(),
+                  Sub(dlg)
+                      For Each c As Control In dlg.Controls
+                          If c.Name.StartsWith("lbl") Then shown(c.Name) = c.Text
+                      Next
+                      dlg.Close()
+                  End Sub)
+        Return shown
+    End Function
 
     <Fact>
     Public Sub TaskDataShowsTheWeather()
         Ui(Sub()
                Dim m As Main = Nothing
                Dim f As frmFlightplan = Planner(m)
-               Dim shown As New Dictionary(Of String, String)
-               Answering(Sub() f.btnTaskData.PerformClick(),
-                         Sub(dlg)
-                             For Each c As Control In dlg.Controls
-                                 If c.Name.StartsWith("lbl") Then shown(c.Name) = c.Text
-                             Next
-                             dlg.Close()
-                         End Sub)
+               Dim shown As Dictionary(Of String, String) = Weather(f)
                Assert.Equal("Valley", shown("lblScenery"))
                Assert.Equal("1750 m", shown("lblWolkenbasis"))
                Assert.Equal("Moderate", shown("lblThermalStrength"))
@@ -298,18 +347,6 @@ Public Class FlightplanTests
                Assert.Equal({"Indicated Airspeed (IAS) needed as numerical value!"}, said)
            End Sub)
     End Sub
-
-    ''' <summary>Answers Mono's file dialog with a file name and its Save or Open button.</summary>
-    Private Shared Function FileAnswer(ByVal file As String) As Action(Of Form)
-        Return Sub(dlg)
-                   For Each c As Control In dlg.Controls
-                       If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = file
-                   Next
-                   For Each c As Control In dlg.Controls
-                       If TypeOf c Is Button AndAlso (c.Text = "Save" OrElse c.Text = "Open") Then CType(c, Button).PerformClick()
-                   Next
-               End Sub
-    End Function
 
     <Fact>
     Public Sub SaveThenLoadGivesTheSameGrid()

@@ -380,9 +380,12 @@ Public Class EditGlider
                 DGVzeile(4) = Val(Polarenline(2)).ToString("0.000")
                 ' GN is derived as in dgvPolare_CellEndEdit: V / 3.6 / Vs.
                 DGVzeile(3) = (Val(Polarenline(0)) / 3.6 / Val(Polarenline(1))).ToString("0.000")
-                If Val(DGVzeile(4)) = -Val(DGVzeile(2)) Then DGVzeile(5) = 9999.99.ToString
-                ' Same Avg formula as in dgvPolare_CellEndEdit: V * CR / (CR + Vs).
-                DGVzeile(5) = (Val(Polarenline(0)) * Val(Polarenline(2)) / (Val(Polarenline(2)) + Val(Polarenline(1)))).ToString("0.00")
+                If Val(DGVzeile(4)) = -Val(DGVzeile(2)) Then
+                    DGVzeile(5) = 9999.99.ToString
+                Else
+                    ' Same Avg formula as in dgvPolare_CellEndEdit: V * CR / (CR + Vs).
+                    DGVzeile(5) = (Val(Polarenline(0)) * Val(Polarenline(2)) / (Val(Polarenline(2)) + Val(Polarenline(1)))).ToString("0.00")
+                End If
                 .Rows.Add(DGVzeile)
             End With
 

@@ -180,7 +180,6 @@ Public Class frmBallastResearch
             Else
                 .dy = 10 : .dyy = 10
             End If
-            .dy = 1 : .dyy = 0.5
             .xFormat = "0"
             .yFormat = "0.00"
         End With

@@ -74,14 +74,14 @@ Public Class frmFlightplan
                 .txtWind.Text = Wind
                 .txtWW.Text = From
 
-                Basis = clsFPL_IGC.Basis.ToString
-                AbflugHoehe = clsFPL_IGC.AbflugHoehe.ToString
-                ZielHoehe = clsFPL_IGC.ZielHoehe.ToString
-                Thermikstaerke = clsFPL_IGC.Thermikstaerke
-                StaerkeVar = clsFPL_IGC.StaerkeVar
-                Thermikweite = clsFPL_IGC.Thermikweite
-                WeiteVar = clsFPL_IGC.Thermikweite
-                ThermikAktivitaet = clsFPL_IGC.ThermikAktivitaet
+                clsFPL_IGC.Basis = Basis
+                clsFPL_IGC.AbflugHoehe = AbflugHoehe
+                clsFPL_IGC.ZielHoehe = ZielHoehe
+                clsFPL_IGC.Thermikstaerke = Thermikstaerke
+                clsFPL_IGC.StaerkeVar = StaerkeVar
+                clsFPL_IGC.Thermikweite = Thermikweite
+                clsFPL_IGC.WeiteVar = WeiteVar
+                clsFPL_IGC.ThermikAktivitaet = ThermikAktivitaet
 
                 .dgvFPL.RowCount = n + 1
                 For j = 0 To n
@@ -1514,12 +1514,12 @@ Anfügen:
         VRmin = Int(VRmin)
         VRmax = Int(VRmax) + 1
 
-        If VRSet.ye - VRSet.ya <= 10 Then
+        If VRmax - VRmin <= 10 Then
             VRSet.ya = VRmin
             VRSet.ye = VRmax
             VRSet.dy = 1
             VRSet.dyy = 0.5
-        ElseIf VRSet.ye - VRSet.ya <= 30 Then
+        ElseIf VRmax - VRmin <= 30 Then
             VRSet.ya = VRmin
             VRSet.ye = VRmax
             VRSet.dy = 2
@@ -1694,13 +1694,13 @@ Anfügen:
                 If zeile.StartsWith("TPHeight1=") Then AbflugHoehe = CInt(Val(zeile.Substring(10)))
 
                 For iTP = 0 To n - 1
-                    If zeile.StartsWith("TPPosX" & iTP.ToString) Then
+                    If zeile.StartsWith("TPPosX" & iTP.ToString & "=") Then
                         ' The value starts after 'TPPosX', the index digits and '='. For
                         ' 'TPPosX12=' that is Substring(9).
                         x(iTP) = Val(zeile.Substring(7 + iTP.ToString.Length))
-                    ElseIf zeile.StartsWith("TPPosY" & iTP.ToString) Then
+                    ElseIf zeile.StartsWith("TPPosY" & iTP.ToString & "=") Then
                         y(iTP) = Val(zeile.Substring(7 + iTP.ToString.Length))
-                    ElseIf zeile.StartsWith("TPPosZ" & iTP.ToString) Then
+                    ElseIf zeile.StartsWith("TPPosZ" & iTP.ToString & "=") Then
                         z(iTP) = Val(zeile.Substring(7 + iTP.ToString.Length))
                         ' Updated on every Z line; after the last one it holds the final
                         ' turnpoint's Z.
@@ -1904,11 +1904,11 @@ Anfügen:
                 If zeile.StartsWith("TPHeight1=") Then AbflugHoehe = CInt(Val(zeile.Substring(10)))
 
                 For iTP = 0 To n - 1
-                    If zeile.StartsWith("TPPosX" & iTP.ToString) Then
+                    If zeile.StartsWith("TPPosX" & iTP.ToString & "=") Then
                         x(iTP) = Val(zeile.Substring(7 + iTP.ToString.Length))
-                    ElseIf zeile.StartsWith("TPPosY" & iTP.ToString) Then
+                    ElseIf zeile.StartsWith("TPPosY" & iTP.ToString & "=") Then
                         y(iTP) = Val(zeile.Substring(7 + iTP.ToString.Length))
-                    ElseIf zeile.StartsWith("TPPosZ" & iTP.ToString) Then
+                    ElseIf zeile.StartsWith("TPPosZ" & iTP.ToString & "=") Then
                         z(iTP) = Val(zeile.Substring(7 + iTP.ToString.Length))
                         ZielHoehe = CInt(z(n - 1))
                     End If
