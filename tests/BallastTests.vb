@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>Tools > Ballast Calculator and Tools > Ballast Research.</summary>
 Public Class BallastTests
 
@@ -18,7 +16,7 @@ Public Class BallastTests
         f.coPlane2.SelectedItem = "Trainer"
         f.coPlane1.SelectedItem = "Racer 15"
         ' Leaving a text box recalculates both planes.
-        GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txtFL, {EventArgs.Empty})
+        Unfocused(f.txtFL)
         f.btnCalculate.PerformClick()
         Return f
     End Function
@@ -48,6 +46,10 @@ Public Class BallastTests
                Assert.False(f.lblWin2.Visible)
                Assert.Equal((t2 - CInt(f.lblTtotal1.Text)).ToString(), f.lblWin1.Text)
                Assert.False(f.lblMessage.Visible)
+               ' A distance that is no number keeps the results.
+               f.txtDist.Text = "far"
+               Unfocused(f.txtDist)
+               Assert.Equal(t1.ToString("0"), f.lblTtotal1.Text)
            End Sub)
     End Sub
 
@@ -58,6 +60,9 @@ Public Class BallastTests
                Dim f As frmBallastCalculator = Calculator(m, "3000")
                Assert.Equal("0", f.lblTtotal1.Text)
                Assert.True(f.lblMessage.Visible)
+               ' Closing the program closes the calculator too.
+               m.Close()
+               Assert.True(f.IsDisposed)
            End Sub)
     End Sub
 
@@ -125,6 +130,25 @@ Public Class BallastTests
     End Sub
 
     <Fact>
+    Public Sub ResearchWithoutClimbShowsZeroOnEveryView()
+        Ui(Sub()
+               Dim m As Main = Start()
+               m.BallastResearchToolStripMenuItem.PerformClick()
+               Dim f As frmBallastResearch = Child(Of frmBallastResearch)(m)
+               ' 0.3 m/s of lift is less than the plane sinks even without water.
+               f.txtmetSt.Text = "0.3"
+               f.btnCalculate.PerformClick()
+               For Each view As RadioButton In {f.optVavg, f.optVPr, f.optSt, f.optR, f.optAlfa}
+                   view.Checked = True
+                   Assert.Equal(0.0F, f.UserDia.ya)
+                   Assert.True(f.UserDia.ye > 0)
+                   Assert.True(Points(f.UserDia, 0).All(Function(q) q.Y = 0))
+                   Painted(f.UserDia)
+               Next
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ResearchRejectsBankOutsideTwentyToSeventy()
         Ui(Sub()
                Dim m As Main = Start()
@@ -133,8 +157,14 @@ Public Class BallastTests
                Assert.Empty(Answering(Sub() f.chkSetAlfa.Checked = True))
                f.optAlfa.Checked = True
                Assert.True(Points(f.UserDia, 0).All(Function(q) q.Y = 40))
+               Dim range() As Single = {f.UserDia.ya, f.UserDia.ye}
                f.txtAlfa.Text = "80"
                Assert.Equal({"Bank must be a number between 20° and 70°!"}, Answering(Sub() f.btnCalculate.PerformClick()))
+               ' The chart keeps the last results.
+               Assert.True(Points(f.UserDia, 0).All(Function(q) q.Y = 40))
+               Assert.Equal(range, {f.UserDia.ya, f.UserDia.ye})
+               f.txtR0.Text = ""
+               Assert.Equal({"Enter number!"}, Answering(Sub() f.btnCalculate.PerformClick()))
            End Sub)
     End Sub
 

@@ -121,6 +121,11 @@ Public Module Behind
         GetType(Control).GetMethod("OnClick", Hidden).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Raises a control's LostFocus as leaving it with the mouse does, before Validating.</summary>
+    Public Sub Unfocused(ByVal c As Control)
+        GetType(Control).GetMethod("OnLostFocus", Hidden).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Types a value into a grid cell and ends the edit.</summary>
     Public Sub Typed(ByVal dgv As DataGridView, ByVal row As Integer, ByVal col As Integer, ByVal text As String)
         dgv.CurrentCell = dgv.Rows(row).Cells(col)

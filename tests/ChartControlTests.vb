@@ -78,6 +78,8 @@ Public Class ChartControlTests
         d.Nextxy(0.1, 0.1)
         d.Nextxy(0.9, 0.9)
         dia.NewLegende(Color.Yellow, 0, 0).Eintrag(Color.Blue, 2, Drawing2D.DashStyle.Solid, "Line")
+        ' A curve of a single point has no line to draw.
+        dia.NewDatas(Color.Red, 2, Drawing2D.DashStyle.Solid).Nextxy(0.5, 0.5)
         Painted(dia)
         Assert.False(dia.pxy.IsEmpty)
     End Sub

@@ -204,6 +204,10 @@ Public Class ChartTests
                Assert.Equal(9, f.UserDia.Dat.Count)
                Assert.StartsWith("CR-Analysis for ", f.UserDia.Ueberschrift)
                Painted(f.UserDia)
+               ' Text that is no number leaves the chart as it is.
+               f.txtR0.Text = "wide"
+               Unfocused(f.txtR0)
+               Assert.Equal(9, f.UserDia.Dat.Count)
            End Sub)
     End Sub
 

@@ -127,6 +127,10 @@ Public Class FlightplanTests
                Dim bmp As New Bitmap(f.picFPL.Width, f.picFPL.Height)
                Assert.Empty(Answering(Sub() f.picFPL.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))))
                Assert.Equal(Color.Red.ToArgb(), Enumerable.Range(0, bmp.Width * bmp.Height).Select(Function(i) bmp.GetPixel(i Mod bmp.Width, i \ bmp.Width).ToArgb()).FirstOrDefault(Function(c) c = Color.Red.ToArgb()))
+               ' A wind that is no number is drawn, and shown, as 0.
+               f.txtWind.Text = "calm"
+               f.picWind.DrawToBitmap(New Bitmap(f.picWind.Width, f.picWind.Height), New Rectangle(0, 0, f.picWind.Width, f.picWind.Height))
+               Assert.Equal("0", f.txtWind.Text)
            End Sub)
     End Sub
 
@@ -139,6 +143,12 @@ Public Class FlightplanTests
                Assert.Equal({"First line must contain height!"}, Calculated(f))
                f.btnClear.PerformClick()
                Assert.Equal(2, f.dgvFPL.RowCount)
+               ' With the start row deleted, a task file still loads.
+               f.dgvFPL.CurrentCell = f.dgvFPL.Rows(0).Cells(0)
+               f.ZeileLoeschenToolStripMenuItem.PerformClick()
+               Assert.Equal(1, f.dgvFPL.RowCount)
+               Answering(Sub() f.btnLoadFile.PerformClick(), FileAnswer(TaskFile()))
+               Assert.Equal(4, f.dgvFPL.RowCount)
            End Sub)
     End Sub
 
@@ -358,6 +368,10 @@ Public Class FlightplanTests
                Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".pln")
                Answering(Sub() f.btnSpeichern.PerformClick(), FileAnswer(file))
                Assert.True(IO.File.Exists(file))
+               ' Saving again and cancelling the dialog leaves the file alone.
+               f.coBallast.Text = "0"
+               Answering(Sub() f.btnSpeichern.PerformClick(), Sub(dlg) dlg.Controls.OfType(Of Button)().First(Function(b) b.Text = "Cancel").PerformClick())
+               Assert.Equal("38", IO.File.ReadAllLines(file)(1))
                f.btnClear.PerformClick()
                f.coBallast.Text = "0"
                Assert.Empty(Answering(Sub() f.btnLoad.PerformClick(), FileAnswer(file)))

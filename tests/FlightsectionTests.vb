@@ -46,6 +46,11 @@ Public Class FlightsectionTests
         ' A crosswind from the side leaves less than the airspeed.
         s.CalcSection(20, 90, 1500, 0, 20, 0, 0, 0, 1)
         Assert.Equal(Math.Sqrt(v * v - 400), s.Vavg, 6)
+        ' A crosswind faster than the plane leaves no ground speed on a leg with height to spare:
+        ' the section ends marked -999.
+        Dim calc As Task = Task.Run(Sub() s.CalcSection(10, 90, 2000, 500, 300, 0, 0, 2, 2))
+        Assert.True(calc.Wait(10000))
+        Assert.Equal(-999, s.Vavg)
     End Sub
 
     <Fact>

@@ -18,6 +18,10 @@ Public Class PlaneTests
         Dim pt() As String = lines(10).Split(","c)
         Assert.Equal(Val(pt(1)), p.Vs_V(Val(pt(0))), 6)
         Assert.Equal(Val(lines(7).Split(","c)(0)), p.First_V(), 6)
+        ' A blank line at the end of the file adds no point.
+        Dim blank As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllLines(blank, lines.Concat({""}))
+        Assert.Equal(lines.Length - 7, New clsPlane(blank).Pts)
         ' Every shipped plane gives a usable polar and at least two classes are shipped.
         Dim classes As New HashSet(Of String)
         For Each f As String In IO.Directory.GetFiles(DataDir, "*.pol")

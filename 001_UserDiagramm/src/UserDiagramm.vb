@@ -332,8 +332,8 @@ Partial Public Class UserDiagramm
                     End If
                 Next
                 ' The curve is drawn after the loop because DrawLines needs the whole converted
-                ' array.
-                If d.Typ = Daten.m_Typ.Kurve Then
+                ' array of at least two points.
+                If d.Typ = Daten.m_Typ.Kurve AndAlso p.Length > 1 Then
                     gr.DrawLines(d.DatPen, p)
                 End If
             End If
@@ -354,8 +354,10 @@ Partial Public Class UserDiagramm
             ypos = pya + (leg.h / 2) + (leg.yr * (pye - pya - leg.h))
             leg.x = xpos - (leg.w / 2)
             leg.y = ypos - (leg.h / 2)
-            g.FillRectangle(New SolidBrush(leg.HiGr), leg.x, leg.y, leg.w, leg.h)
-            g.DrawRectangle(New Pen(Color.Black), leg.x, leg.y, leg.w, leg.h)
+            Using b As New SolidBrush(leg.HiGr)
+                g.FillRectangle(b, leg.x, leg.y, leg.w, leg.h)
+            End Using
+            g.DrawRectangle(Pens.Black, leg.x, leg.y, leg.w, leg.h)
         Next
         ' All boxes are filled before any content is drawn. Where legends overlap, every legend's
         ' text ends up on top of every box.
@@ -427,13 +429,14 @@ Partial Public Class UserDiagramm
         spalLi = leg.x + 30 - 2
 
         For Each li As Legende.Item In leg.ItemList
-            g.DrawString(li.Text, fnt, New SolidBrush(Color.Black), spalLi + 2, acty)
+            g.DrawString(li.Text, fnt, Brushes.Black, spalLi + 2, acty)
             If li.Linie Then
                 Dim p As Pen
                 p = New Pen(li.LiFa)
                 p.Width = li.LiBr
                 p.DashStyle = li.LiStil
                 g.DrawLine(p, spalTex, acty + i, spalLi, acty + i)
+                p.Dispose()
             End If
             If li.Symbol Then
                 Dim b As New SolidBrush(li.SyFa)
@@ -447,10 +450,12 @@ Partial Public Class UserDiagramm
                     Case Daten.Symbol.Raute
                         DrawRaute(b, (spalTex + spalLi) / 2, acty + i, li.SyGro)
                 End Select
+                b.Dispose()
             End If
             If li.Farbe Then
                 Dim p As New SolidBrush(li.Fa)
                 g.FillRectangle(p, spalTex, acty, spalLi - spalTex, 2 * i)
+                p.Dispose()
             End If
             acty += 1.5 * fnt.Height
         Next
@@ -516,7 +521,7 @@ Partial Public Class UserDiagramm
             pye = ho - 3 * fh - 6
         End If
         pxy = New RectangleF(pxa, pya, pxe - pxa, pye - pya)
-        gr.FillRectangle(New SolidBrush(Color.White), pxy)
+        gr.FillRectangle(Brushes.White, pxy)
 
         ' x grid with labels every dx, ticks every dxx
         If dx > 0 Then
@@ -579,6 +584,7 @@ Partial Public Class UserDiagramm
             gr.DrawString(yAchse, fnt, txt, 4, pya - fh - 4)
         End If
         gr.SetClip(New RectangleF(pxa, pya, pxe - pxa + 1, pye - pya + 1))
+        tf.Dispose() : txt.Dispose() : grid.Dispose()
     End Sub
 
     Private Sub InitSetting()
@@ -809,6 +815,7 @@ Partial Public Class UserDiagramm
             myd1.Invalidate()
 
         End If
+        myD.Dispose()
         myD = Nothing
     End Sub
 

@@ -264,31 +264,39 @@ Public Class EditGlider
 
             ' False overwrites an existing file.
             sw = New IO.StreamWriter(Dateiname, False)
-            sw.WriteLine(txtName.Text)
-            sw.WriteLine(coClass.Text)
-            sw.WriteLine(txtIndex.Text)
-            ' Str always writes "." as the decimal sign, so the comma separator cannot clash with
-            ' a culture that uses decimal commas.
-            sw.WriteLine(Str(txtminGF.Text))
-            sw.WriteLine(Str(txtmaxGF.Text))
-            sw.WriteLine(Str(txtrefGF.Text))
-            sw.WriteLine(Str(txtFluFl.Text))
+            ' A field that does not convert ends the save with a message; the file is closed
+            ' either way.
+            Try
+                sw.WriteLine(txtName.Text)
+                sw.WriteLine(coClass.Text)
+                sw.WriteLine(txtIndex.Text)
+                ' Str always writes "." as the decimal sign, so the comma separator cannot clash
+                ' with a culture that uses decimal commas.
+                sw.WriteLine(Str(txtminGF.Text))
+                sw.WriteLine(Str(txtmaxGF.Text))
+                sw.WriteLine(Str(txtrefGF.Text))
+                sw.WriteLine(Str(txtFluFl.Text))
 
-            Dim V As Double
-            Dim Vopt As Double
-            Dim Steigung As Double
-            With dgvPolare
-                Dim i As Integer
-                ' Stops before the placeholder row. An empty cell converts to 0 and is saved as 0.
-                For i = 0 To (.Rows.Count - 1) - 1
-                    V = .Rows(i).Cells(1).Value
-                    Vopt = .Rows(i).Cells(2).Value
-                    Steigung = .Rows(i).Cells(4).Value
-                    sw.WriteLine(Str(V) & "," & Str(Vopt) & "," & Str(Steigung))
-                Next i
+                Dim V As Double
+                Dim Vopt As Double
+                Dim Steigung As Double
+                With dgvPolare
+                    Dim i As Integer
+                    ' Stops before the placeholder row. An empty cell converts to 0 and is saved as
+                    ' 0.
+                    For i = 0 To (.Rows.Count - 1) - 1
+                        V = .Rows(i).Cells(1).Value
+                        Vopt = .Rows(i).Cells(2).Value
+                        Steigung = .Rows(i).Cells(4).Value
+                        sw.WriteLine(Str(V) & "," & Str(Vopt) & "," & Str(Steigung))
+                    Next i
 
-            End With
-            sw.Close()
+                End With
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            Finally
+                sw.Close()
+            End Try
         End With
 
 
@@ -370,6 +378,8 @@ Public Class EditGlider
 
         Do While Not sr.EndOfStream
             Zeile = sr.ReadLine
+            ' Blank lines, such as one at the end of the file, hold no point.
+            If Zeile.Trim = "" Then Continue Do
 
             ' Each point line needs at least three comma-separated fields.
             Polarenline = Zeile.Split(",".ToCharArray)

@@ -113,9 +113,11 @@ Linie50:
             Else
                 'Sinkflug
                 Dim dv As Double = 0.1
+                Dim i As Integer = 0
 
                 ' Finite-difference step on speed toward DH = 0. With DH -200 at v and -190 at v +
-                ' 0.1, v rises by 2. The loop ends only when |DH| < 1.
+                ' 0.1, v rises by 2. The loop ends when |DH| < 1 or after 100 steps; a DH that has
+                ' not settled by then (or is NaN) gives the -999 marker.
                 Do
                     Dim DH1 As Double = DH
                     Dim DH2 As Double
@@ -125,7 +127,9 @@ Linie50:
                     v = a - (DH1 * dv) / (DH2 - DH1)
                     vs = Plane.Vs_V(v)
                     DH = DeltaHoehe()
-                Loop Until (Math.Abs(DH) < 1)
+                    i += 1
+                Loop Until (Math.Abs(DH) < 1) Or i > 100
+                If Not (Math.Abs(DH) < 1) Then tges = -999 : Vavg = -999 : Exit Sub
 
                 ' Surplus height is spent as speed, so no climb is left and MC is recomputed from
                 ' the new speed.

@@ -48,6 +48,8 @@ Public Class clsPlane
         ' Each data line is "v,vs,cr"; Val yields 0 for unreadable fields.
         Do Until FS.EndOfStream
             line = FS.ReadLine
+            ' Blank lines, such as one at the end of the file, hold no point.
+            If line.Trim = "" Then Continue Do
             Dim elem() As String = line.Split(",".ToCharArray)
             If IsNothing(v) Then
                 ReDim v(0)
@@ -63,6 +65,7 @@ Public Class clsPlane
             vs(Pts - 1) = Val(elem(1))
             cr(Pts - 1) = Val(elem(2))
         Loop
+        FS.Close()
     End Sub
 
     Public Sub New(ByVal Glider As EditGlider)

@@ -5,6 +5,7 @@ Public Class frmBallastCalculator
 
     Private Sub BallastCalculator_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' Dont close form!
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Visible = False
     End Sub
@@ -101,6 +102,9 @@ Public Class frmBallastCalculator
 
         Dim Cbal, CRmot, FL, Vm, VmmotFac, Vopt, Vs As Double
 
+        ' Non-numeric input, seen here before Validating when a box loses the focus, leaves the
+        ' results as they are.
+        If Not (IsNumeric(txtFL.Text) AndAlso IsNumeric(txtVm.Text) AndAlso IsNumeric(txtCR1.Text) AndAlso IsNumeric(txtCR2.Text)) Then Exit Sub
         FL = CDbl(txtFL.Text)
         Vm = CDbl(txtVm.Text)
 
@@ -146,6 +150,8 @@ Public Class frmBallastCalculator
         ' Final Glide calculation
 
         Dim Dist, CR, Wind, H, ToCircle, ToGlide, Vm, Vopt, Vs, Hs, Speed As Double
+
+        If Not (IsNumeric(txtDist.Text) AndAlso IsNumeric(txtHeight.Text) AndAlso IsNumeric(txtWind.Text) AndAlso IsNumeric(txtVm.Text) AndAlso IsNumeric(txtCR1.Text) AndAlso IsNumeric(txtCR2.Text)) Then Exit Sub
 
         ' Distance is entered in km and wind in km/h; both become m and m/s here.
         Dist = CDbl(txtDist.Text) * 1000.0

@@ -49,7 +49,11 @@ Public Class frmBallastResearch
         Dim wert As Double
         Dim ballast As Double
 
-        ' Each box must hold a number; CDbl raises an error on anything else.
+        ' Each box must hold a number; otherwise the charts keep the previous results.
+        If Not (IsNumeric(txtmetSt.Text) AndAlso IsNumeric(txtR0.Text) AndAlso IsNumeric(txta.Text) AndAlso IsNumeric(txtHS.Text) AndAlso IsNumeric(txtVmet.Text)) Then
+            MessageBox.Show("Enter number!")
+            Exit Sub
+        End If
         metStmax(1) = CDbl(txtmetSt.Text)
         R0(1) = CDbl(txtR0.Text)
         a(1) = CDbl(txta.Text)
@@ -77,18 +81,18 @@ Public Class frmBallastResearch
                 ballast = (.GFmin + n * VS)
                 .GF_FL(ballast, Allgemein.Curves(1).FL)
                 If chkSetAlfa.Checked Then
-                    ' An invalid bank leaves the loop after the first sample, so the arrays are
-                    ' left partly filled.
+                    ' An invalid bank ends the calculation, so the charts keep the previous
+                    ' results.
                     If Not IsNumeric(txtAlfa.Text) Then
                         .optSteigen()
                         MessageBox.Show("Bank must be a number between 20° and 70°!")
-                        Exit For
+                        Exit Sub
                     End If
                     wert = CDbl(txtAlfa.Text)
                     If wert < 20 OrElse wert > 70 Then
                         .optSteigen()
                         MessageBox.Show("Bank must be a number between 20° and 70°!")
-                        Exit For
+                        Exit Sub
                     End If
                     .optSteigen_AlfaKonst(wert)
                 Else
@@ -132,9 +136,15 @@ Public Class frmBallastResearch
 
             Next
         End With
+        ' Without climb even at the lowest ballast every sample is 0, and so are the limits.
+        If n = 0 Then
+            VR(nBall + 1) = 0 : VR(nBall + 2) = 0 : St(nBall + 1) = 0 : St(nBall + 2) = 0
+            R(nBall + 1) = 0 : R(nBall + 2) = 0 : Alf(nBall + 1) = 0 : Alf(nBall + 2) = 0
+        End If
         ' Taken before the axis rounding below changes these slots; the percentage chart divides
-        ' by this unrounded maximum.
+        ' by this unrounded maximum, taken as 1 when it is 0, so 0 km/h shows as 0 %.
         VRMax = VR(nBall + 2)
+        If VRMax = 0 Then VRMax = 1
         VRMin = VR(nBall + 1)
 
         With VRSet

@@ -3,8 +3,9 @@ Public Class frmCRAnalysis
     Dim CRAnalysisSet As UserDiagramm.UserDiagramm.diaSet
 
     Private Sub frmCRAnalysis_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing only hides the form, so it can be shown again with its inputs and slider
-        ' positions kept.
+        ' The user's close only hides the form, so it can be shown again with its inputs and
+        ' slider positions kept.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Me.Visible = False
     End Sub
@@ -33,6 +34,8 @@ Public Class frmCRAnalysis
         Dim maxCR, Speed As Double
         Dim R As Double
 
+        ' Non-numeric input leaves the previous plot as it is.
+        If Not (IsNumeric(txtR0.Text) AndAlso IsNumeric(txtmaxCR.Text) AndAlso IsNumeric(txtn.Text)) Then Exit Sub
 
         ' Redraw starts from an empty chart; the settings are read back so axis changes made in
         ' the chart survive when AutoScale is off.
@@ -50,7 +53,7 @@ Public Class frmCRAnalysis
         Dim V, DR, Bank, Vs, CRk, gf As Double
         Dim p As clsPlane
 
-        ' The text boxes must hold numbers, and R0 must be positive because it divides R below.
+        ' R0 must be positive because it divides R below.
         R0 = txtR0.Text
         maxCR = txtmaxCR.Text
 

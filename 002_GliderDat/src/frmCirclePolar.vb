@@ -1,8 +1,9 @@
 Public Class frmCirclePolar
     Dim CirclePolarSet As UserDiagramm.UserDiagramm.diaSet
     Private Sub frmCirclePolar_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing only hides the form, so the same instance and its chart settings are reused when
-        ' it is shown again.
+        ' The user's close only hides the form, so the same instance and its chart settings are
+        ' reused when it is shown again.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Me.Visible = False
     End Sub

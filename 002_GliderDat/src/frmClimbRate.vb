@@ -9,8 +9,9 @@ Public Class frmClimbRate
 
 
     Private Sub frmClimbRate_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing only hides the form, so it keeps its inputs and diagram settings for the next
-        ' showing.
+        ' The user's close only hides the form, so it keeps its inputs and diagram settings for
+        ' the next showing.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True : Visible = False
     End Sub
 

@@ -153,13 +153,13 @@ Public Class frmCurves
         MyPen = New Pen(Color.Black, 1)
         Select Case ctrlName
             Case "picWidthOne"
-                MyPen = New Pen(Farbe, 1)
+                MyPen.Color = Farbe : MyPen.Width = 1
             Case "picWidthTwo"
-                MyPen = New Pen(Farbe, 2)
+                MyPen.Color = Farbe : MyPen.Width = 2
             Case "picWidthThree"
-                MyPen = New Pen(Farbe, 3)
+                MyPen.Color = Farbe : MyPen.Width = 3
             Case "picWidthFour"
-                MyPen = New Pen(Farbe, 4)
+                MyPen.Color = Farbe : MyPen.Width = 4
         End Select
         With CType(sender, PictureBox)
             Bo = .Height
@@ -167,6 +167,7 @@ Public Class frmCurves
         End With
         P = e.Graphics
         P.DrawLine(MyPen, 5, Bo / 2, Br - 8, Bo / 2)
+        MyPen.Dispose()
     End Sub
 
     ''' <summary>
@@ -226,6 +227,7 @@ Public Class frmCurves
         End With
         P = e.Graphics
         P.DrawLine(MyPen, 5, Bo / 2, Br - 8, Bo / 2)
+        MyPen.Dispose()
     End Sub
 
     ''' <summary>
@@ -325,6 +327,7 @@ Public Class frmCurves
             MyPen = New Pen(Co(I), Wi(I))
             MyPen.DashStyle = Sty(I)
             P.DrawLine(MyPen, 5, Bo / 2, Br - 8, Bo / 2)
+            MyPen.Dispose()
         End With
     End Sub
 

@@ -2,7 +2,8 @@ Public Class frmDetour
     Dim DetourSet As UserDiagramm.UserDiagramm.diaSet
 
     Private Sub frmDeviation_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Keep the form instance for reuse; closing only hides it.
+        ' Keep the form instance for reuse; the user's close only hides it.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Me.Visible = False
 

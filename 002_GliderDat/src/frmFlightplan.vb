@@ -137,7 +137,7 @@ Public Class frmFlightplan
             coPlane.Items.Add(Planes(i).Name)
         Next
 
-        If coPlane.Items.Count > 1 Then coPlane.SelectedIndex = 0
+        If coPlane.Items.Count > 0 Then coPlane.SelectedIndex = 0
         ' Planes must hold at least one entry, because the section calculator starts with the
         ' first plane.
         Plane = Planes(0)
@@ -625,9 +625,9 @@ Anfügen:
         Dim ym As Single
         Dim W, H As Single
         Dim br As Single
-        ' Empty inputs become 0 so the conversions below have a number.
-        If txtWind.Text = "" Then txtWind.Text = "0"
-        If txtWW.Text = "" Then txtWW.Text = "0"
+        ' Empty or non-numeric inputs become 0 so the conversions below have a number.
+        If Not IsNumeric(txtWind.Text) Then txtWind.Text = "0"
+        If Not IsNumeric(txtWW.Text) Then txtWW.Text = "0"
         Dim wind As Single = CSng(txtWind.Text)
         Dim wrTheta As Single = CSng(txtWW.Text)
         Dim bi As Integer
@@ -674,6 +674,7 @@ Anfügen:
         End If
         wrTheta = wrTheta - 180
         If wrTheta < 0 Then wrTheta += 360
+        p0.Dispose()
 
     End Sub
     Private Sub txtWind_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtWind.KeyPress
@@ -845,6 +846,7 @@ Anfügen:
                 y = CSng(Math.Cos(theta)) * 10
                 p.DashStyle = Drawing2D.DashStyle.Solid
                 g.DrawLine(p, pnt(0).X + x, pnt(0).Y - y, pnt(0).X - x, pnt(0).Y + y)
+                p.Dispose()
             End With
 
         Catch s1x
@@ -912,7 +914,7 @@ Anfügen:
             End If
             .DefaultExt = "pln"
             .Filter = "Plans (*.pln)|*.pln|All (*.*)|*.*"
-            .ShowDialog()
+            If .ShowDialog() = DialogResult.Cancel Then Exit Sub
         End With
 
         datei = SaveFileDia.FileName
@@ -1029,6 +1031,7 @@ Anfügen:
             ReDim Preserve sar(sar.Length)
             sar(sar.Length - 1) = s
         Loop
+        sr.Close()
 
         With dgvFPL
             .Rows.Clear()
@@ -1054,7 +1057,6 @@ Anfügen:
             Next
         End With
 
-        sr.Close()
         picWind.Invalidate()
         picFPL.Invalidate()
 
@@ -1638,8 +1640,8 @@ Anfügen:
             Dim sr As System.IO.StreamReader
             Dim Taupunkt, Temperatur As Double
             Dim sAktCR As String
-            ' Asks before overwriting only when row 1 already has a CR.
-            If Not IsNothing(My.Forms.frmFlightplan.dgvFPL.Rows(1).Cells(6).Value) Then
+            ' Asks before overwriting only when row 1 exists and already has a CR.
+            If My.Forms.frmFlightplan.dgvFPL.RowCount > 1 AndAlso Not IsNothing(My.Forms.frmFlightplan.dgvFPL.Rows(1).Cells(6).Value) Then
                 sAktCR = My.Forms.frmFlightplan.dgvFPL.Rows(1).Cells(6).Value.ToString
                 If MessageBox.Show("Actual datas are overwritten. Sure?", "Load FPL/IGC", MessageBoxButtons.YesNo) = DialogResult.No Then Exit Sub
             End If
@@ -1851,8 +1853,8 @@ Anfügen:
         End Sub
 
         ''' <summary>
-        ''' Unknown labels give 0.5. (1.5).ToString follows the current culture, as does CDbl in
-        ''' Berechnen.
+        ''' Unknown labels give 0.5. (1.5).ToString and (0.5).ToString follow the current culture,
+        ''' as does CDbl in Berechnen.
         ''' </summary>
         Private Function CRVorschlag(ByVal TS As String) As String
             Select Case TS
@@ -1867,7 +1869,7 @@ Anfügen:
                 Case "Very Strong"
                     Return "4"
             End Select
-            Return "0.5"
+            Return (0.5).ToString
         End Function
 
         ''' <summary>

@@ -5,6 +5,7 @@ Public Class frmGlidingNumber
     ''' Closing only hides the form, so this instance is reused.
     ''' </summary>
     Private Sub frmGlidingNumber_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Me.Visible = False
     End Sub

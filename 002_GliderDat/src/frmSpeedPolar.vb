@@ -2,8 +2,9 @@ Public Class frmSpeedPolar
   Private SpeedPolarSet As UserDiagramm.UserDiagramm.diaSet
 
   Private Sub frmSpeedPolar_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-    ' Closing only hides the form, so the same instance and its chart settings survive to be
-    ' shown again.
+    ' The user's close only hides the form, so the same instance and its chart settings
+    ' survive to be shown again.
+    If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
     e.Cancel = True
     Me.Visible = False
   End Sub

@@ -5,8 +5,9 @@ Public Class frmVavgVoptVmet
     Private VavgVoptSet As UserDiagramm.UserDiagramm.diaSet
 
     Private Sub frmGlidingNumber_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing only hides the form, so it keeps its chart and slider state and can be shown
-        ' again.
+        ' The user's close only hides the form, so it keeps its chart and slider state and can be
+        ' shown again.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Me.Visible = False
     End Sub
