@@ -6,7 +6,6 @@ Partial Public Class UserDiagramm
     ''' </summary>
     Public Class Legende
 
-        ' Nested Types 
         Friend Structure Item
             ''' <summary>
             ''' Each constructor sets exactly one combination of the Linie, Symbol and Farbe flags,
@@ -57,7 +56,6 @@ Partial Public Class UserDiagramm
             End Sub
 
 
-            ' Public Fields 
             Public LiFa As Color
             Public LiBr As Integer
             Public LiStil As Drawing2D.DashStyle
@@ -73,7 +71,6 @@ Partial Public Class UserDiagramm
             Public Fa As Color
         End Structure
 
-        ' Fields 
         Public Const liSpace As Integer = 30
         ' Legenden Position und Größe
         Public x As Single = 0.0
@@ -102,27 +99,19 @@ Partial Public Class UserDiagramm
 
         ' Add Item 
         Public Sub Eintrag(ByVal Lfa As Color, ByVal LBr As Integer, ByVal LSt As Drawing2D.DashStyle, ByVal t As String)
-            Dim eintag As Item
-            eintag = New Item(Lfa, LBr, LSt, t)
-            ItemList.Add(eintag)
+            ItemList.Add(New Item(Lfa, LBr, LSt, t))
         End Sub
 
         Public Sub Eintrag(ByVal SFa As Color, ByVal Symbol As Daten.Symbol, ByVal SyGro As Integer, ByVal t As String)
-            Dim eintag As Item
-            eintag = New Item(SFa, Symbol, SyGro, t)
-            ItemList.Add(eintag)
+            ItemList.Add(New Item(SFa, Symbol, SyGro, t))
         End Sub
 
         Public Sub Eintrag(ByVal LFa As Color, ByVal LBr As Integer, ByVal LSt As Drawing2D.DashStyle, ByVal Sfa As Color, ByVal symbol As Daten.Symbol, ByVal SyGro As Integer, ByVal t As String)
-            Dim eintag As Item
-            eintag = New Item(LFa, LBr, LSt, Sfa, symbol, SyGro, t)
-            ItemList.Add(eintag)
+            ItemList.Add(New Item(LFa, LBr, LSt, Sfa, symbol, SyGro, t))
         End Sub
 
         Public Sub Eintrag(ByVal fa As Color, ByVal t As String)
-            Dim eintrag As Item
-            eintrag = New Item(fa, t)
-            ItemList.Add(eintrag)
+            ItemList.Add(New Item(fa, t))
         End Sub
     End Class
 
@@ -293,15 +282,13 @@ Partial Public Class UserDiagramm
     End Sub
 
     Private Sub DrawDreieck(ByVal b As Brush, ByVal x As Single, ByVal y As Single, ByVal gro As Single)
-        Dim p As PointF
         Dim pkt(2) As PointF
-        p = New PointF(x, y)
-        pkt(0).X = p.X - (gro / 2)
-        pkt(0).Y = p.Y + (gro / 3)
-        pkt(1).X = p.X
-        pkt(1).Y = p.Y - (gro / 3) * 2
-        pkt(2).X = p.X + (gro / 2)
-        pkt(2).Y = p.Y + (gro / 3)
+        pkt(0).X = x - (gro / 2)
+        pkt(0).Y = y + (gro / 3)
+        pkt(1).X = x
+        pkt(1).Y = y - (gro / 3) * 2
+        pkt(2).X = x + (gro / 2)
+        pkt(2).Y = y + (gro / 3)
         gr.FillPolygon(b, pkt)
     End Sub
     Public Sub Zeichnen(ByVal g As Graphics)
@@ -376,13 +363,13 @@ Partial Public Class UserDiagramm
         i = leg.x + leg.w / 2
         If i - oxy.X <= 0.25 * oxy.Width Then
             i = leg.x
-            i = CSng(pxy.X) + CSng(i - oxy.X) * pxy.Width / oxy.Width
+            i = pxy.X + (i - oxy.X) * pxy.Width / oxy.Width
         ElseIf i - oxy.X <= 0.75 * oxy.Width Then
-            i = CSng(pxy.X) + CSng(i - oxy.X) * pxy.Width / oxy.Width
+            i = pxy.X + (i - oxy.X) * pxy.Width / oxy.Width
             i -= leg.w / 2
         Else
             i = leg.x + leg.w
-            i = CSng(pxy.X) + CSng(i - oxy.X) * pxy.Width / oxy.Width
+            i = pxy.X + (i - oxy.X) * pxy.Width / oxy.Width
             If i > pxy.X + pxy.Width Then
                 ' This equals the right edge of pxy minus 3, which keeps the box 3 pixels inside.
                 i = i - (i - (pxy.X + pxy.Width)) - 3
@@ -401,13 +388,13 @@ Partial Public Class UserDiagramm
         i = leg.y + leg.h / 2
         If i - oxy.Y <= 0.25 * oxy.Height Then
             i = leg.y
-            i = CSng(pxy.Y) + CSng(i - oxy.Y) * pxy.Height / oxy.Height
+            i = pxy.Y + (i - oxy.Y) * pxy.Height / oxy.Height
         ElseIf i - oxy.Y <= 0.75 * oxy.Height Then
-            i = CSng(pxy.Y) + CSng(i - oxy.Y) * pxy.Height / oxy.Height
+            i = pxy.Y + (i - oxy.Y) * pxy.Height / oxy.Height
             i -= leg.h / 2
         Else
             i = leg.y + leg.h
-            i = CSng(pxy.Y) + CSng(i - oxy.Y) * pxy.Height / oxy.Height
+            i = pxy.Y + (i - oxy.Y) * pxy.Height / oxy.Height
             If i > pxy.Y + pxy.Height Then
                 i = i - (i - (pxy.Y + pxy.Height)) - 3
             End If
@@ -426,7 +413,7 @@ Partial Public Class UserDiagramm
         spalTex = leg.x + 3
         ' The icon column runs from x + 3 to x + 28, and text starts at x + 30. This matches the
         ' 30 pixels MaxW adds to the width.
-        spalLi = leg.x + 30 - 2
+        spalLi = leg.x + Legende.liSpace - 2
 
         For Each li As Legende.Item In leg.ItemList
             g.DrawString(li.Text, fnt, Brushes.Black, spalLi + 2, acty)
@@ -470,9 +457,9 @@ Partial Public Class UserDiagramm
             If PrintOn Then
                 ' The 30 reserves the icon column in front of the text. An empty item list gives a
                 ' width of 0.
-                bre = 30 + g.MeasureString(li.Text, fnt).Width
+                bre = Legende.liSpace + g.MeasureString(li.Text, fnt).Width
             Else
-                bre = 30 + g.MeasureString(li.Text, fnt).Width
+                bre = Legende.liSpace + g.MeasureString(li.Text, fnt).Width
             End If
             If bre > maxbre Then
                 maxbre = bre
@@ -623,9 +610,7 @@ Partial Public Class UserDiagramm
     ''' With pxa = 50, pxe = 450, xa = 0, xe = 1 and x = 0.5, the result is 250.
     ''' </summary>
     Private Function XtoP(ByVal x As Single) As Single
-        Dim abzie As Single
-        abzie = pxa + (pxe - pxa) * (x - xa) / (xe - xa)
-        Return abzie
+        Return pxa + (pxe - pxa) * (x - xa) / (xe - xa)
     End Function
 
     ''' <summary>
@@ -645,7 +630,6 @@ Partial Public Class UserDiagramm
 
     Public Sub RemoveDatas(ByVal datas As Daten)
         Dat.Remove(datas)
-        datas = Nothing
     End Sub
 
     Public Sub RemoveAllDatas()
@@ -673,7 +657,6 @@ Partial Public Class UserDiagramm
 
     Public Sub RemoveLeg(ByVal leg As Legende)
         LegList.Remove(leg)
-        leg = Nothing
     End Sub
 
     '#########################################################################################################################################
@@ -764,8 +747,7 @@ Partial Public Class UserDiagramm
     End Sub
 
     Private Sub UserDiagramm_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        Dim myD As UserDiagramm = CType(sender, UserDiagramm)
-        myD.Zeichnen(e.Graphics)
+        Zeichnen(e.Graphics)
     End Sub
 
     Friend Sub ShowSettings(ByVal sender As Object)
@@ -809,14 +791,11 @@ Partial Public Class UserDiagramm
             ' Event aufrufen
             RaiseEvent SettingChanged(Me, New EventArgs)
             ' In Nutzerdiagramm neu zeichen
-            Dim myd1 As UserDiagramm
             ' The sender must be a UserDiagramm; the menu handler passes Me.
-            myd1 = CType(sender, UserDiagramm)
-            myd1.Invalidate()
+            CType(sender, UserDiagramm).Invalidate()
 
         End If
         myD.Dispose()
-        myD = Nothing
     End Sub
 
     Private Sub UserDiagramm_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
