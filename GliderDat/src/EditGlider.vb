@@ -91,7 +91,7 @@ Public Class EditGlider
     ''' column 4 and column 5. Edits to column 1 derive nothing.
     ''' </summary>
     Private Sub dgvPolare_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPolare.CellEndEdit
-        Dim Vopt As Double
+        Dim Wert As Double
         Dim Steigung As Double
         Dim GN As Double
         Dim V As Double
@@ -106,18 +106,18 @@ Public Class EditGlider
             If IsNothing(.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) Then Exit Sub
             If .Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString = "" Then Exit Sub
 
-            ' Vopt is just the value of the edited cell, whichever column that is. The implicit
+            ' Wert is the value of the edited cell, whichever column that is. The implicit
             ' conversion needs numeric text in the cell.
-            Vopt = .Rows(e.RowIndex).Cells(e.ColumnIndex).Value
+            Wert = .Rows(e.RowIndex).Cells(e.ColumnIndex).Value
             V = .Rows(e.RowIndex).Cells(1).Value
 
             If (e.ColumnIndex = 2) Then
                 ' Example: V = 100 km/h and Vs = 0.8 m/s give GN = 100 / 0.8 / 3.6 = 34.72.
-                GN = V / Vopt / 3.6
+                GN = V / Wert / 3.6
                 .Rows(e.RowIndex).Cells(3).Value = GN.ToString
             ElseIf (e.ColumnIndex = 3) Then
                 ' Inverse of the line above: 100 / 3.6 / 34.72 = 0.8 m/s.
-                Vsink = V / 3.6 / Vopt
+                Vsink = V / 3.6 / Wert
                 .Rows(e.RowIndex).Cells(2).Value = Vsink.ToString
             ElseIf (e.ColumnIndex = 4) Then
                 If IsNothing(.Rows(e.RowIndex).Cells(2).Value) Then Exit Sub
@@ -235,7 +235,7 @@ Public Class EditGlider
             ' If the working folder is itself named Datas, use it. Otherwise, on the first save,
             ' use .\Datas and create it if needed.
             If sVerzeichnisse(sVerzeichnisse.Length - 1) = "Datas" Then
-                .InitialDirectory = IO.Directory.GetCurrentDirectory.ToString
+                .InitialDirectory = IO.Directory.GetCurrentDirectory
             ElseIf .InitialDirectory = "" Then
                 cDirectories = IO.Directory.GetDirectories(".")
                 bekannt = False
@@ -278,7 +278,7 @@ Public Class EditGlider
                 sw.WriteLine(Str(txtFluFl.Text))
 
                 Dim V As Double
-                Dim Vopt As Double
+                Dim Vsink As Double
                 Dim Steigung As Double
                 With dgvPolare
                     Dim i As Integer
@@ -286,9 +286,9 @@ Public Class EditGlider
                     ' 0.
                     For i = 0 To (.Rows.Count - 1) - 1
                         V = .Rows(i).Cells(1).Value
-                        Vopt = .Rows(i).Cells(2).Value
+                        Vsink = .Rows(i).Cells(2).Value
                         Steigung = .Rows(i).Cells(4).Value
-                        sw.WriteLine(Str(V) & "," & Str(Vopt) & "," & Str(Steigung))
+                        sw.WriteLine(Str(V) & "," & Str(Vsink) & "," & Str(Steigung))
                     Next i
 
                 End With
@@ -314,28 +314,23 @@ Public Class EditGlider
         Dim sr As IO.StreamReader
         Dim Zeile As String
         Dim Polarenline() As String
-        Dim NurZahlen() As String
-        Dim Element As String
         Dim i As Integer
         Dim sVerzeichnisse() As String
         Dim cDirectories() As String
         Dim cDirectory As String
-        Dim bekannt As Boolean
 
         With OpenFileDialogPolare
 
             ' Default Directory
             sVerzeichnisse = IO.Directory.GetCurrentDirectory.Split("\".ToCharArray)
             If sVerzeichnisse(sVerzeichnisse.Length - 1) = "Datas" Then
-                .InitialDirectory = IO.Directory.GetCurrentDirectory.ToString
+                .InitialDirectory = IO.Directory.GetCurrentDirectory
             ' Unlike saving, a missing .\Datas folder is not created here.
             ElseIf .InitialDirectory = "" Then
                 cDirectories = IO.Directory.GetDirectories(".")
-                bekannt = False
                 For Each cDirectory In cDirectories
                     If cDirectory = ".\Datas" Then
                         .InitialDirectory = ".\Datas"
-                        bekannt = True
                         Exit For
                     End If
                 Next cDirectory
@@ -422,7 +417,6 @@ Public Class EditGlider
         Dim Steigung As Double
         Dim Avg As Double
         Dim Vopt As Double
-        Dim St As Double
         ' Double, because the table loop steps by 0.1.
         Dim i As Double
         Dim V As Double
@@ -566,7 +560,7 @@ Public Class EditGlider
     ''' <summary>
     ''' Keeps the axis settings of the active view, so switching views and back restores them.
     ''' </summary>
-    Private Sub UserDia_SettingChanged(ByVal sender As Object, ByVal byvale As System.EventArgs) Handles UserDia.SettingChanged
+    Private Sub UserDia_SettingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UserDia.SettingChanged
         If (optSpeedPolar.Checked = True) Then
             PolSet = UserDia.GetSetting
         ElseIf (optVopt.Checked = True) Then

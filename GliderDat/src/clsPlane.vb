@@ -336,12 +336,10 @@ Public Class clsPlane
     End Function
 
     Public Function V_BestAlfa(ByVal Alfa As Double) As Double
-        Dim V, V1, V2, Alfa1, Alfa2 As Double
+        Dim V, V1, V2, Alfa1 As Double
 
         V1 = First_V()
         V2 = VVsmin()
-        Alfa1 = BestAlfa(V1)
-        Alfa2 = BestAlfa(V2)
         ' Alfa must lie between BestAlfa(VVsmin()) and BestAlfa(First_V()); the loop has no cap.
         Do
             V = (V1 + V2) / 2
@@ -507,10 +505,9 @@ Public Class clsPlane
     End Sub
 
     Public Function V_Vs(ByVal vsref As Double) As Double
-        Dim v, vsr, VVsk, vs2, vs3 As Double
+        Dim v, vsr, VVsk, vs2 As Double
 
         VVsk = VVsmin()
-        vs3 = Vs_V(VVsk)
         v = VVsk + 20
         Do
             vs2 = Vs_V(v, vsr)

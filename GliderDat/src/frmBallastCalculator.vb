@@ -100,7 +100,7 @@ Public Class frmBallastCalculator
     Private Sub VoptVs(ByVal pla As clsPlane, ByVal No As Integer)
         ' Vopt and Vs
 
-        Dim Cbal, CRmot, FL, Vm, VmmotFac, Vopt, Vs As Double
+        Dim Cbal, CR, FL, Vm, GF, Vopt, Vs As Double
 
         ' Non-numeric input, seen here before Validating when a box loses the focus, leaves the
         ' results as they are.
@@ -109,19 +109,19 @@ Public Class frmBallastCalculator
         Vm = CDbl(txtVm.Text)
 
         If No = 1 Then
-            CRmot = CDbl(txtCR1.Text)
+            CR = CDbl(txtCR1.Text)
             Cbal = CDbl(coBallast1.Text)
         Else
-            CRmot = CDbl(txtCR2.Text)
+            CR = CDbl(txtCR2.Text)
             Cbal = CDbl(coBallast2.Text)
         End If
 
         ' Ballast percent interpolates between GFmin and GFmax. With GFmin 30, GFmax 40 and 50 %
         ' the result is 35.
-        VmmotFac = pla.GFmin + ((pla.GFmax - pla.GFmin) * Cbal / 100.0)
-        pla.GF_FL(VmmotFac, FL)
+        GF = pla.GFmin + ((pla.GFmax - pla.GFmin) * Cbal / 100.0)
+        pla.GF_FL(GF, FL)
 
-        Vopt = pla.Vopt_St_vm(CRmot, Vm, Vs)
+        Vopt = pla.Vopt_St_vm(CR, Vm, Vs)
 
         If (No = 1) Then
             lblVopt1.Text = Vopt.ToString("0.00")

@@ -245,8 +245,8 @@ Public Class frmBallastResearch
     End Sub
 
     Private Sub Aktualisieren()
-        Dim a, b, c, d As Daten
-        Dim legV, legSt, legR, legAlf As Legende
+        Dim a As Daten
+        Dim legV, legSt As Legende
         Dim n As Integer
 
 

@@ -31,7 +31,7 @@ Public Class frmCRAnalysis
 
     Sub AktualisiereCRAnalysis()
         Dim R0, n, mSt As Double
-        Dim maxCR, Speed As Double
+        Dim maxCR, Radius As Double
         Dim R As Double
 
         ' Non-numeric input leaves the previous plot as it is.
@@ -101,8 +101,7 @@ Public Class frmCRAnalysis
             Vs = p.mSt_R(R)
             Daten1.Nextxy(R, Vs)
         Next R
-        
-        p = Curves(1).Plane
+
         '---------------------------------
         ' With Ballast
 
@@ -119,14 +118,14 @@ Public Class frmCRAnalysis
         ' Points stop once the turn radius reaches R0, where the profile has no lift left.
         For V = p.First_V() To p.VVsmin Step 0.1
             Bank = p.BestAlfa(V)
-            Speed = p.Radius(V, Bank)
-            If Speed >= R0 Then Exit For
+            Radius = p.Radius(V, Bank)
+            If Radius >= R0 Then Exit For
             Vs = p.Vs_V(V)
             CRk = p.Vsk(Vs, Bank)
             ' This uses the centred profile, not mSt_R, so the dashed curve ignores the centre
             ' offset. The offset is reset to 0 below for its optimum.
-            Vs = maxCR - maxCR * (Speed / R0) ^ n
-            Daten1.Nextxy(Speed, Vs - CRk)
+            Vs = maxCR - maxCR * (Radius / R0) ^ n
+            Daten1.Nextxy(Radius, Vs - CRk)
         Next V
 
         p.InitThermik(R0, maxCR, n, 0)
@@ -149,12 +148,12 @@ Public Class frmCRAnalysis
 
         For V = p.First_V() To p.VVsmin Step 0.1
             Bank = p.BestAlfa(V)
-            Speed = p.Radius(V, Bank)
-            If Speed >= R0 Then Exit For
+            Radius = p.Radius(V, Bank)
+            If Radius >= R0 Then Exit For
             Vs = p.Vs_V(V)
             CRk = p.Vsk(Vs, Bank)
-            Vs = p.mSt_R(Speed)
-            Daten1.Nextxy(Speed, Vs - CRk)
+            Vs = p.mSt_R(Radius)
+            Daten1.Nextxy(Radius, Vs - CRk)
         Next V
 
         p.optSteigen()
@@ -175,14 +174,14 @@ Public Class frmCRAnalysis
 
         Bank = hbBank.Value
         For V = p.First_V() To p.VVsmin Step 0.1
-            Speed = p.Radius(V, Bank)
+            Radius = p.Radius(V, Bank)
             ' At a fixed bank, wide radii are skipped, not ended on, so the loop runs over the
             ' whole speed range.
-            If Speed < R0 Then
+            If Radius < R0 Then
                 Vs = p.Vs_V(V)
                 CRk = p.Vsk(Vs, Bank)
-                Vs = p.mSt_R(Speed)
-                Daten1.Nextxy(Speed, Vs - CRk)
+                Vs = p.mSt_R(Radius)
+                Daten1.Nextxy(Radius, Vs - CRk)
             End If
         Next
 

@@ -30,47 +30,47 @@ Public Class frmCirclePolar
         ' Old series are cleared so each refresh replaces the curves instead of adding to them.
         UserDia.RemoveAllDatas()
         CirclePolarSet = UserDia.GetSetting
-        Dim support As clsPlane
+        Dim p As clsPlane
         Dim Alfa, V, VV As Double
         Dim Vsk, Vs, Vk, Radius As Double
         Dim Data, Tipp As UserDiagramm.UserDiagramm.Daten
         Dim Leg As UserDiagramm.UserDiagramm.Legende = UserDia.NewLegende(Color.Yellow, 1, 1)
         Dim TippLeg As UserDiagramm.UserDiagramm.Legende = UserDia.NewLegende(Color.Yellow, 0, 0)
-        Dim LaengeLegende As String
+        Dim LegText As String
         For i As Integer = 1 To 4
-            support = Curves(i).Plane
+            p = Curves(i).Plane
             If Curves(i).Aktiv Then
                 Data = UserDia.NewDatas(Curves(i).Farbe, Curves(i).Width, Curves(i).Style)
                 Tipp = UserDia.NewDatas(Curves(i).Farbe, UserDiagramm.UserDiagramm.Daten.Symbol.Quadrat, 10)
                 ' Ballast is a percentage between GFmin and GFmax. For example, 300 + (500 − 300)
                 ' · 50 / 100 = 400.
-                VV = support.GFmin + (support.GFmax - support.GFmin) * Curves(i).Ballast / 100
-                support.GF_FL(VV, Curves(i).FL)
+                VV = p.GFmin + (p.GFmax - p.GFmin) * Curves(i).Ballast / 100
+                p.GF_FL(VV, Curves(i).FL)
                 ' Runs in 0.1 steps and stops just below VVsmin. If First_V is above that limit,
                 ' this curve gets no points.
-                For V = support.First_V To support.VVsmin * 0.99 Step 0.1
-                    Alfa = support.BestAlfa(V)
-                    Radius = support.Radius(V, Alfa)
-                    Vs = support.Vs_V(V)
-                    Vsk = support.Vsk(Vs, Alfa)
+                For V = p.First_V To p.VVsmin * 0.99 Step 0.1
+                    Alfa = p.BestAlfa(V)
+                    Radius = p.Radius(V, Alfa)
+                    Vs = p.Vs_V(V)
+                    Vsk = p.Vsk(Vs, Alfa)
                     Data.Nextxy(CSng(Radius), CSng(Vsk))
                 Next V
                 If chkBank.Checked Then
                     Alfa = hbBank.Value
-                    V = support.V_BestAlfa(Alfa)
-                    Vs = support.Vs_V(V)
-                    Radius = support.Radius(V, Alfa)
-                    Vsk = support.Vsk(Vs, Alfa)
-                    Vk = support.Vk(V, Alfa)
+                    V = p.V_BestAlfa(Alfa)
+                    Vs = p.Vs_V(V)
+                    Radius = p.Radius(V, Alfa)
+                    Vsk = p.Vsk(Vs, Alfa)
+                    Vk = p.Vk(V, Alfa)
                     Tipp.Nextxy(CSng(Radius), CSng(Vsk))
                     ' IAS scales Vk by the square root of the density ratio. For example, a ratio
                     ' of 0.81 gives 100 km/h → 90 km/h.
-                    LaengeLegende = String.Concat("Bank=", Alfa.ToString("0°"), ", V=", Vk.ToString("0km/h"), ", IAS=", (Vk * Math.Sqrt(clsPlane.Rho_FL(support.FL) / clsPlane.rho(0))).ToString("0km/h"), ", Vs=", Vsk.ToString("0.00 m/s"), ",Radius=", Radius.ToString("0.0 m"))
-                    TippLeg.Eintrag(Curves(i).Farbe, UserDiagramm.UserDiagramm.Daten.Symbol.Quadrat, 10, LaengeLegende)
+                    LegText = String.Concat("Bank=", Alfa.ToString("0°"), ", V=", Vk.ToString("0km/h"), ", IAS=", (Vk * Math.Sqrt(clsPlane.Rho_FL(p.FL) / clsPlane.rho(0))).ToString("0km/h"), ", Vs=", Vsk.ToString("0.00 m/s"), ",Radius=", Radius.ToString("0.0 m"))
+                    TippLeg.Eintrag(Curves(i).Farbe, UserDiagramm.UserDiagramm.Daten.Symbol.Quadrat, 10, LegText)
                 End If
                 If Curves(i).Leg <> "" Then
-                    LaengeLegende = Curves(i).Leg
-                    Leg.Eintrag(Curves(i).Farbe, CInt(Curves(i).Width), Curves(i).Style, LaengeLegende)
+                    LegText = Curves(i).Leg
+                    Leg.Eintrag(Curves(i).Farbe, CInt(Curves(i).Width), Curves(i).Style, LegText)
                 End If
             End If
         Next i

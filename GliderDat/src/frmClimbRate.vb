@@ -31,9 +31,9 @@ Public Class frmClimbRate
 
     Sub AktualisiereClimbRate()
         Dim i As Integer
-        Dim d1 As Double
-        Dim v, CR_st As Double
-        Dim r, KR, g, CR As Double
+        Dim Alfa As Double
+        Dim v, Vs As Double
+        Dim r, KR, mSt, Vsk As Double
         Dim n As Double
 
         Dim LinR, LinV As UserDiagramm.UserDiagramm.Daten
@@ -68,8 +68,8 @@ Public Class frmClimbRate
         ' Lift falls from MaxCR at the centre to 0 at maxR. With 5 m/s, 200 m and n 2 it is 3.75
         ' m/s at 100 m.
         For r = 0 To maxR
-            CR = MaxCR - MaxCR * (r / maxR) ^ n
-            LinR.Nextxy(CSng(r), CSng(CR))
+            mSt = MaxCR - MaxCR * (r / maxR) ^ n
+            LinR.Nextxy(CSng(r), CSng(mSt))
         Next r
 
         'Leistungskurven
@@ -85,16 +85,16 @@ Public Class frmClimbRate
                     .Plane.GF_FL(GF, .FL)
 
                     For v = .Plane.First_V To .Plane.VVsmin Step 0.1
-                        d1 = .Plane.BestAlfa(v)
-                        KR = .Plane.Radius(v, d1)
+                        Alfa = .Plane.BestAlfa(v)
+                        KR = .Plane.Radius(v, Alfa)
                         ' The model has no lift beyond maxR, so the curve stops there.
                         If KR >= maxR Then Exit For
-                        CR_st = .Plane.Vs_V(v)
-                        CR = .Plane.Vsk(CR_st, d1)
-                        g = MaxCR - MaxCR * (KR / maxR) ^ n
+                        Vs = .Plane.Vs_V(v)
+                        Vsk = .Plane.Vsk(Vs, Alfa)
+                        mSt = MaxCR - MaxCR * (KR / maxR) ^ n
                         ' Net climb is the thermal lift at the turn radius minus the glider's sink
                         ' in that turn.
-                        LinR.Nextxy(CSng(KR), CSng(g - CR))
+                        LinR.Nextxy(CSng(KR), CSng(mSt - Vsk))
                     Next v
 
                     If .Leg <> "" Then

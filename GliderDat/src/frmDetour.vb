@@ -1,7 +1,7 @@
 Public Class frmDetour
     Dim DetourSet As UserDiagramm.UserDiagramm.diaSet
 
-    Private Sub frmDeviation_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmDetour_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Keep the form instance for reuse; the user's close only hides it.
         If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
@@ -100,11 +100,10 @@ Public Class frmDetour
 
     End Sub
     Private Function VRCalc(ByVal plane As clsPlane, ByVal St As Double) As Double
-        'Berechnung des Vollkreises für einen gegenen Pullup
-        Dim Vopt, W, VR As Double
+        'Berechnung des Vollkreises für einen gegebenen Pullup
+        Dim Vopt, W As Double
         Vopt = plane.Vopt_St_vm(St, 0, W)
-        VR = Vopt * St / (St + W)
-        VRCalc = VR
+        VRCalc = Vopt * St / (St + W)
     End Function
 
 End Class

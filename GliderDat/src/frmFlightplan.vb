@@ -245,13 +245,10 @@ Public Class frmFlightplan
         Dim Richtung As Double
         Dim i As Integer
         Dim L As Integer
-        Dim s1x As String
         Dim s1, s2 As String
         Dim tGes As Double
         Dim SumDist As Double
-        Dim s3x As String
         Dim k As Integer
-        Dim s4x As String
         Dim DeltaD, DeltaDir, DeltaDet, H0zu, GNDetCos, GNDetSin, DeltatGes, Distanz As Double
 
         Try
@@ -291,8 +288,7 @@ Public Class frmFlightplan
                             For L = 3 To 8
                                 Erg = .Rows(i).Cells(L).Value
                                 If Not IsNumeric(Erg) Then
-                                    s1x = "Cannot calculate " & .Rows(i).Cells(0).Value.ToString & ". Missing Distance, Height, CR, Vmet or MC."
-                                    MessageBox.Show(s1x)
+                                    MessageBox.Show("Cannot calculate " & .Rows(i).Cells(0).Value.ToString & ". Missing Distance, Height, CR, Vmet or MC.")
                                     Exit Sub
                                 End If
 
@@ -361,8 +357,7 @@ Public Class frmFlightplan
                         For L = 3 To 8
                             Erg = .Rows(i).Cells(L).Value
                             If Not IsNumeric(Erg) Then
-                                s3x = "Cannot calculate " & .Rows(i).Cells(0).Value.ToString & ". Missing Distance, Height, CR, Vmet or MC."
-                                MessageBox.Show(s3x)
+                                MessageBox.Show("Cannot calculate " & .Rows(i).Cells(0).Value.ToString & ". Missing Distance, Height, CR, Vmet or MC.")
                                 Exit Sub
                             End If
 
@@ -537,8 +532,7 @@ Public Class frmFlightplan
                     If s1.Length >= 3 Then
                         If s1.Substring(0, 3) = "Leg" Then
                             SumDist = SumDist + CDbl(.Rows(L).Cells(3).Value)
-                            s4x = .Rows(L).Cells(13).Value.ToString
-                            tGes = tGes + HHMMSStoSek(s4x)
+                            tGes = tGes + HHMMSStoSek(.Rows(L).Cells(13).Value.ToString)
                         End If
                     End If
                 Next
@@ -697,26 +691,23 @@ Anfügen:
     ''' at one scale with north up.
     ''' </summary>
     Private Sub picFPL_Paint(ByVal sender As Object, ByVal e2 As System.Windows.Forms.PaintEventArgs) Handles picFPL.Paint
-        Dim s1x As Exception
-
         Try
             Dim g As Graphics = e2.Graphics
             Dim W0, H0 As Single
-            ' H0 holds the usable width and W0 the usable height. They go to XtoP as xpmax and
+            ' W0 holds the usable width and H0 the usable height. They go to XtoP as xpmax and
             ' ypmax, giving a box from 10 to width-20 and from 10 to height-20.
-            H0 = picFPL.Width - 20
-            W0 = picFPL.Height - 20
+            W0 = picFPL.Width - 20
+            H0 = picFPL.Height - 20
             Dim xp0, yp0 As Single
             xp0 = 10
             yp0 = 10
 
-            Dim h2(0) As String
-            Dim s2s(0) As String
+            Dim sDist(0) As String
+            Dim sDir(0) As String
             Dim s1, s2 As String
             Dim theta As Double
             Dim i As Integer
             Dim j As Integer
-            Dim huhu As Exception
             Dim p As Pen
             Dim x, y As Single
             Dim x1max, y1max, y1min, x1min As Single
@@ -728,8 +719,8 @@ Anfügen:
                     ' the drawing.
                     For i = 1 To .RowCount - 1
                         If i = 1 Then 'Erste Zeile (Abflugbasis bis 
-                            h2(0) = .Rows(i).Cells(3).Value.ToString
-                            s2s(0) = .Rows(i).Cells(5).Value.ToString
+                            sDist(0) = .Rows(i).Cells(3).Value.ToString
+                            sDir(0) = .Rows(i).Cells(5).Value.ToString
                         Else
                             If IsNothing(.Rows(i).Cells(0).Value) Then
                                 Exit Sub
@@ -742,30 +733,30 @@ Anfügen:
                             If IsNothing(s2) Then s2 = ""
 
                             If s1 = "" OrElse (s1.Substring(0, 3) = "Leg" AndAlso s2.Length >= 3 AndAlso s2.Substring(0, 3) = "Leg") Then
-                                ReDim Preserve h2(h2.Length)
-                                ReDim Preserve s2s(s2s.Length)
-                                h2(h2.Length - 1) = .Rows(i).Cells(3).Value.ToString
-                                s2s(s2s.Length - 1) = .Rows(i).Cells(5).Value.ToString
+                                ReDim Preserve sDist(sDist.Length)
+                                ReDim Preserve sDir(sDir.Length)
+                                sDist(sDist.Length - 1) = .Rows(i).Cells(3).Value.ToString
+                                sDir(sDir.Length - 1) = .Rows(i).Cells(5).Value.ToString
 
                             End If
                         End If
                     Next
-                Catch huhu
+                Catch ex As Exception
                     Exit Sub
                 End Try
 
-                If h2.Length < 1 Then Exit Sub
+                If sDist.Length < 1 Then Exit Sub
 
-                Dim pnt(h2.Length) As System.Drawing.PointF
+                Dim pnt(sDist.Length) As System.Drawing.PointF
                 pnt(0).X = 0
                 pnt(0).Y = 0
 
                 ' Each point adds one section vector: x from the sine and y from the cosine of the
                 ' direction, so 0° points up after XtoP flips y.
                 For i = 1 To pnt.Length - 1
-                    theta = CDbl(s2s(i - 1)) * Pi / 180
-                    pnt(i).X = CSng(h2(i - 1)) * Math.Sin(theta)
-                    pnt(i).Y = CSng(h2(i - 1)) * Math.Cos(theta)
+                    theta = CDbl(sDir(i - 1)) * Pi / 180
+                    pnt(i).X = CSng(sDist(i - 1)) * Math.Sin(theta)
+                    pnt(i).Y = CSng(sDist(i - 1)) * Math.Cos(theta)
                     If i > 0 Then
                         pnt(i).X += pnt(i - 1).X
                         pnt(i).Y += pnt(i - 1).Y
@@ -786,38 +777,38 @@ Anfügen:
 
                 '2. Wertbereich
                 For k = 0 To pnt.Length - 1
-                    Call XtoP(pnt(k).X, pnt(k).Y, x1max, x1min, y1max, y1min, H0, xp0, W0, yp0)
+                    Call XtoP(pnt(k).X, pnt(k).Y, x1max, x1min, y1max, y1min, W0, xp0, H0, yp0)
                 Next
 
                 g.DrawLines(Pens.Black, pnt)
 
                 ' The second pass takes Leg rows only. The first Leg fills slot 0, and later ones
                 ' grow the arrays.
-                ReDim h2(0)
-                ReDim s2s(0)
+                ReDim sDist(0)
+                ReDim sDir(0)
                 For s = 1 To .RowCount - 1
                     s1 = .Rows(s).Cells(0).Value.ToString
                     If IsNothing(s1) Then s1 = ""
                     If s1.Length >= 3 Then
                         If s1.Substring(0, 3) = "Leg" Then
-                            If Not IsNothing(h2(0)) Then
-                                ReDim Preserve h2(h2.Length)
-                                ReDim Preserve s2s(s2s.Length)
+                            If Not IsNothing(sDist(0)) Then
+                                ReDim Preserve sDist(sDist.Length)
+                                ReDim Preserve sDir(sDir.Length)
                             End If
-                            h2(h2.Length - 1) = .Rows(s).Cells(3).Value.ToString
-                            s2s(s2s.Length - 1) = .Rows(s).Cells(5).Value.ToString
+                            sDist(sDist.Length - 1) = .Rows(s).Cells(3).Value.ToString
+                            sDir(sDir.Length - 1) = .Rows(s).Cells(5).Value.ToString
                         End If
                     End If
                 Next
 
-                ReDim pnt(h2.Length)
+                ReDim pnt(sDist.Length)
                 pnt(0).X = 0
                 pnt(0).Y = 0
 
                 For k = 1 To pnt.Length - 1
-                    theta = CDbl(s2s(k - 1)) * Pi / 180
-                    pnt(k).X = CSng(h2(k - 1)) * Math.Sin(theta)
-                    pnt(k).Y = CSng(h2(k - 1)) * Math.Cos(theta)
+                    theta = CDbl(sDir(k - 1)) * Pi / 180
+                    pnt(k).X = CSng(sDist(k - 1)) * Math.Sin(theta)
+                    pnt(k).Y = CSng(sDist(k - 1)) * Math.Cos(theta)
                     If k > 0 Then
                         pnt(k).X += pnt(k - 1).X
                         pnt(k).Y += pnt(k - 1).Y
@@ -826,7 +817,7 @@ Anfügen:
 
                 ' Legs are mapped with the ranges of the sections, so both lines share one scale.
                 For s = 0 To pnt.Length - 1
-                    Call XtoP(pnt(s).X, pnt(s).Y, x1max, x1min, y1max, y1min, H0, xp0, W0, yp0)
+                    Call XtoP(pnt(s).X, pnt(s).Y, x1max, x1min, y1max, y1min, W0, xp0, H0, yp0)
                 Next
 
                 p = New Pen(Color.Black)
@@ -841,7 +832,7 @@ Anfügen:
 
 
                 '##Richtung Gleitflug
-                theta = (CDbl(s2s(0)) - 90) * Pi / 180
+                theta = (CDbl(sDir(0)) - 90) * Pi / 180
                 x = CSng(Math.Sin(theta)) * 10
                 y = CSng(Math.Cos(theta)) * 10
                 p.DashStyle = Drawing2D.DashStyle.Solid
@@ -849,7 +840,7 @@ Anfügen:
                 p.Dispose()
             End With
 
-        Catch s1x
+        Catch ex As Exception
             MessageBox.Show("Error in Paint!")
         End Try
 
@@ -867,11 +858,9 @@ Anfügen:
         smin = (xpmax - xpmin) / (ypmax - ypmin)
         If smax > smin Then
             fak = (xpmax - xpmin) / (xmax - xmin)
-            xpmin = xpmin
             ypmax = -(ypmax - ypmin - fak * (ymax - ymin)) / 2 + ypmax
         Else
             fak = (ypmax - ypmin) / (ymax - ymin)
-            ypmax = ypmax
             xpmin = (xpmax - xpmin - fak * (xmax - xmin)) / 2 + xpmin
         End If
         x = xpmin + fak * (x - xmin)
@@ -900,14 +889,12 @@ Anfügen:
             ' subfolder if one exists.
             Dim s() As String = System.IO.Directory.GetCurrentDirectory.Split("\".ToCharArray)
             If s(s.Length - 1) = "Plans" Then
-                .InitialDirectory = System.IO.Directory.GetCurrentDirectory.ToString
+                .InitialDirectory = System.IO.Directory.GetCurrentDirectory
             ElseIf .InitialDirectory = "" Then
                 Dim verzeichnis As String() = System.IO.Directory.GetDirectories(".")
-                Dim bl As Boolean = False
                 For Each V As String In verzeichnis
                     If V = ".\Plans" Then
                         .InitialDirectory = ".\Plans"
-                        bl = True
                         Exit For
                     End If
                 Next
@@ -972,14 +959,12 @@ Anfügen:
         With OpenFileDia
             Dim sDir() As String = System.IO.Directory.GetCurrentDirectory.Split("\".ToCharArray)
             If sDir(sDir.Length - 1) = "Plans" Then
-                .InitialDirectory = System.IO.Directory.GetCurrentDirectory.ToString
+                .InitialDirectory = System.IO.Directory.GetCurrentDirectory
             ElseIf .InitialDirectory = "" Then
                 Dim verzeichnis As String() = System.IO.Directory.GetDirectories(".")
-                Dim bl As Boolean = False
                 For Each V As String In verzeichnis
                     If V = ".\Plans" Then
                         .InitialDirectory = ".\Plans"
-                        bl = True
                         Exit For
                     End If
                 Next
@@ -1639,10 +1624,8 @@ Anfügen:
             Dim gefunden As Boolean = False
             Dim sr As System.IO.StreamReader
             Dim Taupunkt, Temperatur As Double
-            Dim sAktCR As String
             ' Asks before overwriting only when row 1 exists and already has a CR.
             If My.Forms.frmFlightplan.dgvFPL.RowCount > 1 AndAlso Not IsNothing(My.Forms.frmFlightplan.dgvFPL.Rows(1).Cells(6).Value) Then
-                sAktCR = My.Forms.frmFlightplan.dgvFPL.Rows(1).Cells(6).Value.ToString
                 If MessageBox.Show("Actual datas are overwritten. Sure?", "Load FPL/IGC", MessageBoxButtons.YesNo) = DialogResult.No Then Exit Sub
             End If
 

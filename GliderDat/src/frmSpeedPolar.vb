@@ -38,7 +38,7 @@ Public Class frmSpeedPolar
 
     Leg = UserDia.NewLegende(Color.Yellow, 0, 1)
 
-    Dim r As clsPlane, GF As Double
+    Dim p As clsPlane, GF As Double
 
     Dim Vs, V As Double
 
@@ -46,7 +46,7 @@ Public Class frmSpeedPolar
 
 
     For Mindex As Integer = 1 To 4
-      r = Curves(Mindex).Plane
+      p = Curves(Mindex).Plane
 
 
       If Curves(Mindex).Aktiv Then
@@ -54,12 +54,12 @@ Public Class frmSpeedPolar
 
         ' Interpolates GF between GFmin and GFmax by ballast percent; for example, 300 to 500 at
         ' 50 % gives 400.
-        GF = r.GFmin + (r.GFmax - r.GFmin) * Curves(Mindex).Ballast / 100
-        r.GF_FL(GF, Curves(Mindex).FL)
-        V = r.First_V()
+        GF = p.GFmin + (p.GFmax - p.GFmin) * Curves(Mindex).Ballast / 100
+        p.GF_FL(GF, Curves(Mindex).FL)
+        V = p.First_V()
         ' Samples every 1 km/h from First_V up to 300 km/h.
         Do While V <= 300
-          Vs = r.Vs_V(V)
+          Vs = p.Vs_V(V)
           Bd.Nextxy(V, Vs)
           V = V + 1.0#
         Loop
@@ -70,10 +70,10 @@ Public Class frmSpeedPolar
 
         If chkGN.Checked Then
           Bd = UserDia.NewDatas(Curves(Mindex).Farbe, UserDiagramm.UserDiagramm.Daten.Symbol.Kreis, 10)
-          V = r.Vopt_St_vm(0, 0, Vs)
+          V = p.Vopt_St_vm(0, 0, Vs)
           Bd.Nextxy(V, Vs)
           For V_GN As Double = V To 300
-            Vs = r.Vs_V(V_GN)
+            Vs = p.Vs_V(V_GN)
             ' Speed in km/h over 3.6 gives m/s, and divided by sink that is the glide ratio; for
             ' example, 180 km/h at 2 m/s gives 25. Only the first speed whose ratio falls below
             ' the label value gets marked.

@@ -52,7 +52,7 @@ Public Class frmTAS
 
   End Sub
 
-  Private Sub UserDia_SettingChanged(ByVal sender As Object, ByVal byvale As System.EventArgs) Handles UserDia.SettingChanged
+  Private Sub UserDia_SettingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UserDia.SettingChanged
     AktualisiereTAS()
   End Sub
 End Class

@@ -4,13 +4,13 @@ Public Class frmVavgVopt
     ''' <summary>
     ''' Closing only hides the form, so this instance is reused.
     ''' </summary>
-    Private Sub frmGlidingNumber_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmVavgVopt_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Me.Visible = False
     End Sub
 
-    Private Sub GlidingNumber_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmVavgVopt_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         VavgVoptSet.Ueberschrift = "Vavg - Vopt"
         VavgVoptSet.xoben = False
@@ -32,7 +32,7 @@ Public Class frmVavgVopt
 
     Public Sub AktualisiereVavgVopt()
         Dim myD As UserDiagramm.UserDiagramm.Daten, mySym As UserDiagramm.UserDiagramm.Daten
-        Dim VavgVopt As Double, i As Double
+        Dim i As Double
         Dim Leg As UserDiagramm.UserDiagramm.Legende
         Dim p As clsPlane, BW As Double, VS As Double
         Dim jj As Integer

@@ -1,10 +1,8 @@
-Imports GliderDat.clsPlane
-
 Public Class frmVavgVoptVmet
 
     Private VavgVoptSet As UserDiagramm.UserDiagramm.diaSet
 
-    Private Sub frmGlidingNumber_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmVavgVoptVmet_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The user's close only hides the form, so it keeps its chart and slider state and can be
         ' shown again.
         If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
@@ -12,7 +10,7 @@ Public Class frmVavgVoptVmet
         Me.Visible = False
     End Sub
 
-    Private Sub GlidingNumber_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmVavgVoptVmet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         VavgVoptSet.Ueberschrift = "Vavg - Vopt - Vmet"
         VavgVoptSet.xoben = False
         VavgVoptSet.xAchse = "V [km/h]"
@@ -36,12 +34,12 @@ Public Class frmVavgVoptVmet
     End Sub
 
     Public Sub AktualisiereVavgVopt()
-        Dim Legenda As UserDiagramm.UserDiagramm.Legende
+        Dim Leg As UserDiagramm.UserDiagramm.Legende
         Dim VavgBlue, VavgRed As UserDiagramm.UserDiagramm.Daten
         Dim VoptBlue, VoptRed As UserDiagramm.UserDiagramm.Daten
-        Dim Lineliste As Drawing2D.DashStyle
+        Dim Linienart As Drawing2D.DashStyle
         Dim v, vm, st, GF As Double
-        Dim lyth, sw As Double
+        Dim vs As Double
         Dim CI As Integer
         Dim P0 As clsPlane
         '*************************************************
@@ -53,11 +51,11 @@ Public Class frmVavgVoptVmet
 
         VavgVoptSet = UserDia.GetSetting
 
-        'LineaListe als durch gezogene Linie definieren
-        Lineliste = Drawing2D.DashStyle.Solid
+        'Linienart als durchgezogene Linie definieren
+        Linienart = Drawing2D.DashStyle.Solid
 
         'Erstelle eine Legende, deren Koordinaten innerhalb des Diagrammes liegen
-        Legenda = UserDia.NewLegende(Color.Yellow, 0, 0)
+        Leg = UserDia.NewLegende(Color.Yellow, 0, 0)
 
         ' Only curve 1 is plotted.
         CI = 1
@@ -69,8 +67,8 @@ Public Class frmVavgVoptVmet
         'Vavg Berechnen
 
         If Curves(CI).Aktiv Then
-            'Neue Linienet mit der Farbe aus der Nummer, die Strichstärke ussd die Linienart definieren
-            VavgBlue = UserDia.NewDatas(Color.Blue, Curves(CI).Width, Lineliste)
+            'Neue Linien mit der Farbe aus der Nummer, der Strichstärke und der Linienart definieren
+            VavgBlue = UserDia.NewDatas(Color.Blue, Curves(CI).Width, Linienart)
             VoptBlue = UserDia.NewDatas(Color.Blue, Curves(CI).Width, Drawing2D.DashStyle.Dash)
             'Flächenbelastung bestimmen
             GF = P0.GFmin + (P0.GFmax - P0.GFmin) * Curves(CI).Ballast / 100
@@ -78,20 +76,20 @@ Public Class frmVavgVoptVmet
             P0.GF_FL(GF, Curves(CI).FL)
 
 
-            'Bestimme die Höchste Geukeit
-            v = P0.Vopt_St_vm(0, 0, lyth)
+            'Bestimme die Geschwindigkeit des besten Gleitens
+            v = P0.Vopt_St_vm(0, 0, vs)
             ' Points up to 300 km/h are computed, though the x axis ends at 240.
             Do While v <= 300
-                st = P0.St_vopt_vm(v, 0, lyth)
+                st = P0.St_vopt_vm(v, 0, vs)
                 VoptBlue.Nextxy(v, st)
-                ' Average speed from cruise speed and climb rate, e.g. v = 150, st = 2, lyth = 1
+                ' Average speed from cruise speed and climb rate, e.g. v = 150, st = 2, vs = 1
                 ' gives 150 * 2 / 3 = 100 km/h.
-                VavgBlue.Nextxy(v * st / (st + lyth), st)
+                VavgBlue.Nextxy(v * st / (st + vs), st)
 
                 v += 1
             Loop
 
-            VavgRed = UserDia.NewDatas(Color.Red, Curves(CI).Width, Lineliste)
+            VavgRed = UserDia.NewDatas(Color.Red, Curves(CI).Width, Linienart)
             VoptRed = UserDia.NewDatas(Color.Red, Curves(CI).Width, Drawing2D.DashStyle.Dash)
 
             v = P0.VVsmin
@@ -99,14 +97,14 @@ Public Class frmVavgVoptVmet
             ' LargeChange of 10, the user can scroll only up to 300 (3.00 m/s).
             vm = hbVmet.Value / 100
             Do While v <= 300
-                st = P0.St_vopt_vm(v, vm, lyth)
-                ' When vm reaches lyth, no Vavg point is added, because the divisor st + lyth - vm
+                st = P0.St_vopt_vm(v, vm, vs)
+                ' When vm reaches vs, no Vavg point is added, because the divisor st + vs - vm
                 ' could drop to zero or below; v jumps to P0.V_Vs(vm) instead.
-                If vm >= lyth Then
+                If vm >= vs Then
                     v = P0.V_Vs(vm)
-                    st = P0.St_vopt_vm(v, vm, lyth)
+                    st = P0.St_vopt_vm(v, vm, vs)
                 ElseIf st >= 0 Then
-                    VavgRed.Nextxy(v * st / (st + lyth - vm), st)
+                    VavgRed.Nextxy(v * st / (st + vs - vm), st)
                 End If
                 ' Negative climb rates are not plotted, since the y axis starts at 0.
                 If st >= 0 Then
@@ -116,10 +114,10 @@ Public Class frmVavgVoptVmet
             Loop
 
             If Curves(CI).Leg <> "" Then
-                Legenda.Eintrag(Color.Red, CInt(Curves(CI).Width), Lineliste, "Vavg, Vmet=" & vm & " m/s")
-                Legenda.Eintrag(Color.Red, CInt(Curves(CI).Width), Drawing2D.DashStyle.Dash, "Vopt, Vmet=" & vm & " m/s")
-                Legenda.Eintrag(Color.Blue, CInt(Curves(CI).Width), Lineliste, "Vavg, Vmet= " & "0" & " m/s")
-                Legenda.Eintrag(Color.Blue, CInt(Curves(CI).Width), Drawing2D.DashStyle.Dash, "Vopt, Vmet= " & "0" & " m/s")
+                Leg.Eintrag(Color.Red, CInt(Curves(CI).Width), Linienart, "Vavg, Vmet=" & vm & " m/s")
+                Leg.Eintrag(Color.Red, CInt(Curves(CI).Width), Drawing2D.DashStyle.Dash, "Vopt, Vmet=" & vm & " m/s")
+                Leg.Eintrag(Color.Blue, CInt(Curves(CI).Width), Linienart, "Vavg, Vmet= " & "0" & " m/s")
+                Leg.Eintrag(Color.Blue, CInt(Curves(CI).Width), Drawing2D.DashStyle.Dash, "Vopt, Vmet= " & "0" & " m/s")
             End If
         End If
 

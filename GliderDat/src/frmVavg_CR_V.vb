@@ -4,13 +4,13 @@ Public Class frmVavg_CR_V
     ''' <summary>
     ''' Closing only hides the form, so this instance and its settings are kept for the next show.
     ''' </summary>
-    Private Sub frmGlidingNumber_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frmVavg_CR_V_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Me.Visible = False
     End Sub
 
-    Private Sub GlidingNumber_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmVavg_CR_V_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         VavgCRVSet.Ueberschrift = "Vavg(CR, V)"
         VavgCRVSet.xoben = False
@@ -36,11 +36,10 @@ Public Class frmVavg_CR_V
         Dim VavgVopt As Double, VT_VR As Double, VS As Double
         Dim i As Double, Farben() As Color
         Dim Leg As UserDiagramm.UserDiagramm.Legende
-        Dim cldash As System.Drawing.Drawing2D.DashStyle
         Dim jj As Integer, VR() As Double, IndexP As Integer
         Dim sLeg As String, BW As Double
         Dim p As clsPlane 'Plane
-        Dim oldVavg_B As Double, GF As Double, GF0 As Double
+        Dim oldVavg_B As Double
         UserDia.RemoveAllDatas()
         VavgCRVSet = UserDia.GetSetting
         Leg = UserDia.NewLegende(Color.Yellow, 0, 0)
@@ -60,7 +59,7 @@ Public Class frmVavg_CR_V
         Leg.Eintrag(Color.Yellow, sLeg)
         For jj = 1 To 4
             myD = UserDia.NewDatas(Farben(jj), 2, System.Drawing.Drawing2D.DashStyle.Solid)
-            mySym = UserDia.NewDatas(Farben(jj), CType(0, UserDiagramm.UserDiagramm.Daten.Symbol), 8)
+            mySym = UserDia.NewDatas(Farben(jj), UserDiagramm.UserDiagramm.Daten.Symbol.Kreis, 8)
             oldVavg_B = p.Vopt_St_vm(0, 0, VS)
             VavgVopt = p.Vopt_St_vm(VR(jj), 0, VS)
             ' Average speed is V*CR/(CR+VS), e.g. 120*2/(2+1) = 80 km/h.
