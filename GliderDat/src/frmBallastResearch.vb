@@ -44,10 +44,10 @@ Public Class frmBallastResearch
     Private VR(nBall + 2) As Double, St(nBall + 2) As Double, Alf(nBall + 2) As Double, R(nBall + 2) As Double
 
     Private Sub Calculate()
-        Dim VS As Double, TempS As Double
+        Dim dGF As Double, Vs As Double
         Dim n As Integer
         Dim wert As Double
-        Dim ballast As Double
+        Dim GF As Double
 
         ' Each box must hold a number; otherwise the charts keep the previous results.
         If Not (IsNumeric(txtmetSt.Text) AndAlso IsNumeric(txtR0.Text) AndAlso IsNumeric(txta.Text) AndAlso IsNumeric(txtHS.Text) AndAlso IsNumeric(txtVmet.Text)) Then
@@ -62,14 +62,14 @@ Public Class frmBallastResearch
 
         With Allgemein.Curves(1).Plane
             Me.txtPlane.Text = .Name
-            ballast = .GFmin + (.GFmax - .GFmin) * Allgemein.Curves(1).Ballast / 100
-            ' The parentheses pass a copy, so GF_FL cannot write back into ballast; this call only
+            GF = .GFmin + (.GFmax - .GFmin) * Allgemein.Curves(1).Ballast / 100
+            ' The parentheses pass a copy, so GF_FL cannot write back into GF; this call only
             ' serves the flight-level display, as the loop resets the weight per sample.
-            .GF_FL((ballast), Allgemein.Curves(1).FL)
+            .GF_FL((GF), Allgemein.Curves(1).FL)
             Me.txtFL.Text = .FL.ToString
             .InitThermik(R0(1), metStmax(1), a(1), 0)
             ' nBall+1 samples from GFmin to GFmax; with nBall = 20 each step is 5 % of the range.
-            VS = (.GFmax - .GFmin) / nBall
+            dGF = (.GFmax - .GFmin) / nBall
 
             ' Seeded so that the first real sample replaces both the minimum and the maximum.
             VR(nBall + 1) = 1000 : VR(nBall + 2) = -1000
@@ -78,8 +78,8 @@ Public Class frmBallastResearch
             Alf(nBall + 1) = 1000 : Alf(nBall + 2) = -1000
 
             For n = 0 To nBall
-                ballast = (.GFmin + n * VS)
-                .GF_FL(ballast, Allgemein.Curves(1).FL)
+                GF = (.GFmin + n * dGF)
+                .GF_FL(GF, Allgemein.Curves(1).FL)
                 If chkSetAlfa.Checked Then
                     ' An invalid bank ends the calculation, so the charts keep the previous
                     ' results.
@@ -102,10 +102,10 @@ Public Class frmBallastResearch
                     St(n) = .SteigWerte.St
                     R(n) = .SteigWerte.R
                     Alf(n) = .SteigWerte.Alfa
-                    VR(n) = .Vopt_St_vm(.SteigWerte.St, 0, TempS)
+                    VR(n) = .Vopt_St_vm(.SteigWerte.St, 0, Vs)
                     ' HS * VR / 3.6 turns km/h into m/s so it can be combined with the climb and
                     ' sink rates.
-                    VR(n) = VR(n) * .SteigWerte.St / (St(n) + TempS - Vmet(1) - HS(1) * VR(n) / 3.6)
+                    VR(n) = VR(n) * .SteigWerte.St / (St(n) + Vs - Vmet(1) - HS(1) * VR(n) / 3.6)
                 Else
                     ' Once climb is no longer positive, every remaining sample repeats the last
                     ' valid one, or is zero at n = 0, and sampling stops.

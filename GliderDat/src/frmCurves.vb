@@ -52,15 +52,15 @@ Public Class frmCurves
     Handles chk2.CheckedChanged, chk3.CheckedChanged, chk4.CheckedChanged
         Dim CtlName As String
         Dim I As Integer
-        Dim Ack As Boolean
+        Dim Aktiv As Boolean
         Dim Ctrl As Control
 
         CtlName = CType(sender, CheckBox).Name
         ' The digit sits at index 3 of "chk2".."chk4". Renaming the check boxes breaks this.
         I = CInt(CtlName.Substring(3, 1))
-        Ack = CType(sender, CheckBox).Checked
+        Aktiv = CType(sender, CheckBox).Checked
         'Status der Completeboxen einstellen
-        If Ack Then
+        If Aktiv Then
             If I = 3 Then
                 If Not chk2.Checked Then
                     ' Unchecking here re-enters this handler with Checked False, which hides row 3
@@ -86,13 +86,13 @@ Public Class frmCurves
             If TypeOf (Ctrl) Is ComboBox Then
                 ' Matches any control whose name contains the row digit. This holds only while the
                 ' names in Panel1 carry no other digits.
-                If Ctrl.Name.LastIndexOf(I.ToString) > -1 Then Ctrl.Visible = Ack
+                If Ctrl.Name.LastIndexOf(I.ToString) > -1 Then Ctrl.Visible = Aktiv
             End If
             If TypeOf (Ctrl) Is TextBox Then
-                If Ctrl.Name.LastIndexOf(I.ToString) > -1 Then Ctrl.Visible = Ack
+                If Ctrl.Name.LastIndexOf(I.ToString) > -1 Then Ctrl.Visible = Aktiv
             End If
             If TypeOf (Ctrl) Is PictureBox Then
-                If Ctrl.Name.LastIndexOf(I.ToString) > -1 Then Ctrl.Visible = Ack
+                If Ctrl.Name.LastIndexOf(I.ToString) > -1 Then Ctrl.Visible = Aktiv
             End If
         Next
     End Sub
@@ -106,11 +106,11 @@ Public Class frmCurves
     Handles coClass1.SelectedIndexChanged, coClass2.SelectedIndexChanged, _
     coClass3.SelectedIndexChanged, coClass4.SelectedIndexChanged
         Dim ctrl As Control
-        Dim ctrlName, CtlName As String
+        Dim Klasse, CtlName As String
         Dim cbo As ComboBox
         Dim J As Integer
 
-        ctrlName = CType(sender, ComboBox).Text
+        Klasse = CType(sender, ComboBox).Text
         CtlName = CType(sender, ComboBox).Name
         ' The last character of the name is the row digit, e.g. "coClass3" gives "3".
         CtlName = CtlName.Substring(CtlName.Length - 1)
@@ -120,9 +120,9 @@ Public Class frmCurves
                     cbo = CType(ctrl, ComboBox)
                     cbo.Items.Clear()
                     For J = 0 To Planes.Length - 1
-                        If ctrlName = "All" Then
+                        If Klasse = "All" Then
                             cbo.Items.Add(Planes(J).Name)
-                        ElseIf Planes(J).PlaneClass = ctrlName Then
+                        ElseIf Planes(J).PlaneClass = Klasse Then
                             cbo.Items.Add(Planes(J).Name)
                         End If
                         ' Selects the first entry as soon as the first match is added. This raises
@@ -146,7 +146,7 @@ Public Class frmCurves
             picWidthThree.Paint, picWidthFour.Paint
         Dim ctrlName As String
         Dim MyPen As Pen
-        Dim Bo, Br As Single
+        Dim Ho, Br As Single
         Dim P As Drawing.Graphics
 
         ctrlName = CType(sender, PictureBox).Name
@@ -162,11 +162,11 @@ Public Class frmCurves
                 MyPen.Color = Farbe : MyPen.Width = 4
         End Select
         With CType(sender, PictureBox)
-            Bo = .Height
+            Ho = .Height
             Br = .Width
         End With
         P = e.Graphics
-        P.DrawLine(MyPen, 5, Bo / 2, Br - 8, Bo / 2)
+        P.DrawLine(MyPen, 5, Ho / 2, Br - 8, Ho / 2)
         MyPen.Dispose()
     End Sub
 
@@ -206,7 +206,7 @@ Public Class frmCurves
             picStyleDashDot.Paint, picStyleDot.Paint
         Dim ctrlName As String
         Dim MyPen As Pen
-        Dim Bo, Br As Single
+        Dim Ho, Br As Single
         Dim P As System.Drawing.Graphics
 
         ctrlName = CType(sender, PictureBox).Name
@@ -222,11 +222,11 @@ Public Class frmCurves
                 MyPen.DashStyle = Drawing2D.DashStyle.DashDot
         End Select
         With CType(sender, PictureBox)
-            Bo = .Height
+            Ho = .Height
             Br = .Width
         End With
         P = e.Graphics
-        P.DrawLine(MyPen, 5, Bo / 2, Br - 8, Bo / 2)
+        P.DrawLine(MyPen, 5, Ho / 2, Br - 8, Ho / 2)
         MyPen.Dispose()
     End Sub
 
@@ -314,7 +314,7 @@ Public Class frmCurves
             picCurve3.Paint, picCurve4.Paint
         Dim S As String
         Dim I As Integer
-        Dim Bo, Br As Single
+        Dim Ho, Br As Single
         Dim MyPen As Pen
         Dim P As System.Drawing.Graphics
 
@@ -322,11 +322,11 @@ Public Class frmCurves
         I = CInt(S.Substring(S.Length - 1))
         P = e.Graphics
         With CType(sender, PictureBox)
-            Bo = .Height
+            Ho = .Height
             Br = .Width
             MyPen = New Pen(Co(I), Wi(I))
             MyPen.DashStyle = Sty(I)
-            P.DrawLine(MyPen, 5, Bo / 2, Br - 8, Bo / 2)
+            P.DrawLine(MyPen, 5, Ho / 2, Br - 8, Ho / 2)
             MyPen.Dispose()
         End With
     End Sub
@@ -342,7 +342,7 @@ Public Class frmCurves
         Dim Ctrl As Control
         Dim S As String
         Dim A As Form
-        Dim Plane As Boolean
+        Dim gefunden As Boolean
 
         ' Curve 1 has no check box and is always active.
         Curves(1).Aktiv = True
@@ -352,7 +352,7 @@ Public Class frmCurves
 
         For I = 1 To 4
             If Curves(I).Aktiv Then
-                Plane = False
+                gefunden = False
                 For Each Ctrl In Me.Panel1.Controls
                     If Ctrl.Name = "coPlane" + CStr(I) Then
                         Curves(I).PlaneName = CType(Ctrl, ComboBox).Text
@@ -361,14 +361,14 @@ Public Class frmCurves
                             ' Curves(I).Plane keeps its earlier value.
                             If Planes(J).Name = Curves(I).PlaneName Then
                                 Curves(I).Plane = Planes(J)
-                                Plane = True
+                                gefunden = True
                                 Exit For
                             End If
                         Next
                     End If
-                    If Plane Then Exit For
+                    If gefunden Then Exit For
                 Next
-                Plane = False
+                gefunden = False
                 For Each Ctrl In Me.Panel1.Controls
                     If Ctrl.Name = "coBallast" + CStr(I) Then
                         S = Ctrl.Text
