@@ -9,7 +9,7 @@ Public Class frmFlightplan
     ''' 14 are not kept; Load recalculates them.
     ''' </summary>
     Public Class Variants
-        Public Na As String
+        Public Name As String
         Private Plane As String
         Private Ballast As String
         Private FlightLevel As String
@@ -30,7 +30,7 @@ Public Class frmFlightplan
         Private p(12, 0) As Object
         Private n As Integer
         Public Sub New(ByVal Nam As String)
-            Na = Nam
+            Name = Nam
 
             Dim j, i As Integer
             ' Reads the default form instance from My.Forms, so it captures the window in use only
@@ -228,9 +228,7 @@ Public Class frmFlightplan
     ''' </summary>
     Private Sub Berechnen()
         Dim Ballast As Double
-        ' In this method FS is the flight level and hides the field, so the section calculator is
-        ' reached as Me.FS.
-        Dim FS As Double
+        Dim FL As Double
         Dim s As Double
         Dim CR0 As Double
         Dim R0 As Double
@@ -252,7 +250,7 @@ Public Class frmFlightplan
         Dim DeltaD, DeltaDir, DeltaDet, H0zu, GNDetCos, GNDetSin, DeltatGes, Distanz As Double
 
         Try
-            FS = CDbl(coFL.Text)
+            FL = CDbl(coFL.Text)
             Ballast = CDbl(coBallast.Text)
             For i = 0 To Planes.Length - 1
                 If coPlane.Text = Planes(i).Name Then
@@ -264,7 +262,7 @@ Public Class frmFlightplan
             Wind = CDbl(txtWind.Text)
             wRi = CDbl(txtWW.Text)
 
-            Plane.Ballast_FL(Ballast, FS)
+            Plane.Ballast_FL(Ballast, FL)
             With dgvFPL
                 ' Lift data, when selected, fill CR and MC before FillMissedValues runs, so they
                 ' win over copied values.
@@ -1564,8 +1562,8 @@ Anfügen:
         If coll.Count = 0 Then Exit Sub
 
         Dim Zei As Integer = coll(0)
-        VList(Zei).Na = txtDescription.Text
-        liVariants.Items(Zei) = VList(Zei).Na
+        VList(Zei).Name = txtDescription.Text
+        liVariants.Items(Zei) = VList(Zei).Name
 
     End Sub
 #End Region

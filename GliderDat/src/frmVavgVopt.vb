@@ -31,7 +31,7 @@ Public Class frmVavgVopt
     End Sub
 
     Public Sub AktualisiereVavgVopt()
-        Dim myD As UserDiagramm.UserDiagramm.Daten, mySym As UserDiagramm.UserDiagramm.Daten
+        Dim VavgLine As UserDiagramm.UserDiagramm.Daten, VoptLine As UserDiagramm.UserDiagramm.Daten
         Dim i As Double
         Dim Leg As UserDiagramm.UserDiagramm.Legende
         Dim p As clsPlane, BW As Double, VS As Double
@@ -42,19 +42,19 @@ Public Class frmVavgVopt
         For jj = 1 To 4
             p = Curves(jj).Plane
             If Curves(jj).Aktiv Then
-                myD = UserDia.NewDatas(Curves(jj).Farbe, Curves(jj).Width, Curves(jj).Style)
-                mySym = UserDia.NewDatas(Curves(jj).Farbe, Curves(jj).Width, Curves(jj).Style)
+                VavgLine = UserDia.NewDatas(Curves(jj).Farbe, Curves(jj).Width, Curves(jj).Style)
+                VoptLine = UserDia.NewDatas(Curves(jj).Farbe, Curves(jj).Width, Curves(jj).Style)
                 ' Ballast 0 % gives GFmin and 100 % gives GFmax.
                 BW = p.GFmin + (p.GFmax - p.GFmin) * Curves(jj).Ballast / 100
                 p.GF_FL(BW, Curves(jj).FL)
-                Dim GF_0 As Double, GF As Double
-                GF_0 = p.Vopt_St_vm(0, 0, VS)
-                ' Speeds run from the start speed to 300 in 1 km/h steps. mySym plots GF against
-                ' flying speed, myD against the average speed, e.g. 150*2/(2+1.5) ≈ 85.7 km/h.
-                For i = GF_0 To 300
-                    GF = p.St_vopt_vm(i, 0, VS)
-                    mySym.Nextxy(CType(i, Single), CType(GF, Single))
-                    myD.Nextxy(CType(i * GF / (GF + VS), Single), CType(GF, Single))
+                Dim V0 As Double, St As Double
+                V0 = p.Vopt_St_vm(0, 0, VS)
+                ' Speeds run from the start speed to 300 in 1 km/h steps. VoptLine plots St against
+                ' flying speed, VavgLine against the average speed, e.g. 150*2/(2+1.5) ≈ 85.7 km/h.
+                For i = V0 To 300
+                    St = p.St_vopt_vm(i, 0, VS)
+                    VoptLine.Nextxy(CType(i, Single), CType(St, Single))
+                    VavgLine.Nextxy(CType(i * St / (St + VS), Single), CType(St, Single))
                 Next
                 ' Curves with empty legend text are drawn but not listed.
                 If Curves(jj).Leg <> "" Then

@@ -39,7 +39,7 @@ Public Class frmVavg_CR_V
         Dim jj As Integer, VR() As Double, IndexP As Integer
         Dim sLeg As String, BW As Double
         Dim p As clsPlane 'Plane
-        Dim oldVavg_B As Double
+        Dim V0 As Double
         UserDia.RemoveAllDatas()
         VavgCRVSet = UserDia.GetSetting
         Leg = UserDia.NewLegende(Color.Yellow, 0, 0)
@@ -60,7 +60,7 @@ Public Class frmVavg_CR_V
         For jj = 1 To 4
             myD = UserDia.NewDatas(Farben(jj), 2, System.Drawing.Drawing2D.DashStyle.Solid)
             mySym = UserDia.NewDatas(Farben(jj), UserDiagramm.UserDiagramm.Daten.Symbol.Kreis, 8)
-            oldVavg_B = p.Vopt_St_vm(0, 0, VS)
+            V0 = p.Vopt_St_vm(0, 0, VS)
             VavgVopt = p.Vopt_St_vm(VR(jj), 0, VS)
             ' Average speed is V*CR/(CR+VS), e.g. 120*2/(2+1) = 80 km/h.
             VT_VR = VavgVopt * VR(jj) / (VR(jj) + VS)
@@ -71,7 +71,7 @@ Public Class frmVavg_CR_V
                 mySym.Nextxy(CType(VavgVopt, Single), CType(VT_VR, Single))
                 IndexP = 3
             End If
-            For i = oldVavg_B To 300
+            For i = V0 To 300
                 VS = p.Vs_V(i)
                 VavgVopt = i * VR(jj) / (VR(jj) + VS)
                 myD.Nextxy(CType(i, Single), CType(VavgVopt, Single))
