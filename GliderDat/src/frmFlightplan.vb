@@ -231,8 +231,8 @@ Public Class frmFlightplan
         Dim FL As Double
         Dim s As Double
         Dim CR0 As Double
-        Dim R0 As Double
-        Dim a As Double
+        Dim MC As Double
+        Dim Vm As Double
         Dim H0 As Double
         Dim VRm As Double
         Dim v0 As Double
@@ -300,9 +300,9 @@ Public Class frmFlightplan
                                     Case 6
                                         CR0 = CDbl(Erg)
                                     Case 7
-                                        a = CDbl(Erg)
+                                        Vm = CDbl(Erg)
                                     Case 8
-                                        R0 = CDbl(Erg)
+                                        MC = CDbl(Erg)
                                 End Select
                             Next
                             Erg = .Rows(i - 1).Cells(4).Value
@@ -310,7 +310,7 @@ Public Class frmFlightplan
                                 Exit Sub
                             End If
                             H0zu = CDbl(Erg)
-                            Me.FS.CalcSection(s, Richtung, H0zu, H0, Wind, wRi, a, CR0, R0)
+                            Me.FS.CalcSection(s, Richtung, H0zu, H0, Wind, wRi, Vm, CR0, MC)
                             .Rows(i - 1).Cells(4).Value = Me.FS.H1
                             Me.FS.FG = False
 
@@ -359,7 +359,6 @@ Public Class frmFlightplan
                                 Exit Sub
                             End If
 
-                            ' CalcSection receives Vm as a and MC as R0.
                             Select Case L
                                 Case 3 'Dist
                                     s = CDbl(Erg)
@@ -370,9 +369,9 @@ Public Class frmFlightplan
                                 Case 6 'CR
                                     CR0 = CDbl(Erg)
                                 Case 7 'Vm
-                                    a = CDbl(Erg)
+                                    Vm = CDbl(Erg)
                                 Case 8 'MC
-                                    R0 = CDbl(Erg)
+                                    MC = CDbl(Erg)
                             End Select
                         Next
 
@@ -382,7 +381,7 @@ Public Class frmFlightplan
                         End If
                         H0zu = CDbl(Erg)
 
-                        Me.FS.CalcSection(s, Richtung, H0zu, H0, Wind, wRi, a, CR0, R0)
+                        Me.FS.CalcSection(s, Richtung, H0zu, H0, Wind, wRi, Vm, CR0, MC)
                         ' Only with CR 0 is the entered end height replaced by the calculated one;
                         ' otherwise the entered height is kept.
                         If CR0 = 0 Then .Rows(i).Cells(4).Value = Me.FS.H2
@@ -481,12 +480,12 @@ Public Class frmFlightplan
                         VRm = CDbl(.Rows(i).Cells(14).Value)
                         Richtung = DeltaDir
                         s = Distanz
-                        a = 0
+                        Vm = 0
                         CR0 = 1
                         Do
                             'Nur VR in Variable speichern
-                            R0 = CR0
-                            Me.FS.CalcSection(s, Richtung, H0zu, H0, Wind, wRi, a, CR0, R0)
+                            MC = CR0
+                            Me.FS.CalcSection(s, Richtung, H0zu, H0, Wind, wRi, Vm, CR0, MC)
                             v0 = Me.FS.Vavg
 
                             'Es funktionieren nur sinnvolle Geschwindigkeiten
@@ -508,11 +507,11 @@ Public Class frmFlightplan
                             ' the correction is applied. Example: CR 1.0, v0 80, v1 80.01 and
                             ' target 85 give a next CR of about 1.2505.
                             CR0 += 0.001
-                            R0 = CR0
-                            Me.FS.CalcSection(s, Richtung, H0zu, H0, Wind, wRi, a, CR0, R0)
+                            MC = CR0
+                            Me.FS.CalcSection(s, Richtung, H0zu, H0, Wind, wRi, Vm, CR0, MC)
                             v1 = Me.FS.Vavg
                             CR0 -= (v1 - VRm) / (v1 - v0) * 0.001 * 0.5
-                            R0 = CR0
+                            MC = CR0
                         Loop
                     End If
 
@@ -688,9 +687,9 @@ Anfügen:
     ''' Draws the sections as a black line and the legs as a dashed red line with red points, both
     ''' at one scale with north up.
     ''' </summary>
-    Private Sub picFPL_Paint(ByVal sender As Object, ByVal e2 As System.Windows.Forms.PaintEventArgs) Handles picFPL.Paint
+    Private Sub picFPL_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles picFPL.Paint
         Try
-            Dim g As Graphics = e2.Graphics
+            Dim g As Graphics = e.Graphics
             Dim W0, H0 As Single
             ' W0 holds the usable width and H0 the usable height. They go to XtoP as xpmax and
             ' ypmax, giving a box from 10 to width-20 and from 10 to height-20.
@@ -1112,9 +1111,9 @@ Anfügen:
         End If
         Dim o As Object
         Dim H0 As String
-        Dim Vm As String
+        Dim CR As String
         Dim MC As String
-        Dim Vloc As String
+        Dim Vm As String
         Dim i As Integer
 
         Try
@@ -1130,12 +1129,11 @@ Anfügen:
                     H0 = "0"
                 End If
 
-                ' Vm here carries the CR column, and Vloc carries the Vm column.
                 o = .Cells(6).Value
                 If IsNumeric(o) Then
-                    Vm = o.ToString()
+                    CR = o.ToString()
                 Else
-                    Vm = "1"
+                    CR = "1"
                 End If
 
                 o = .Cells(8).Value
@@ -1147,9 +1145,9 @@ Anfügen:
 
                 o = .Cells(7).Value
                 If IsNumeric(o) Then
-                    Vloc = o.ToString()
+                    Vm = o.ToString()
                 Else
-                    Vloc = "0"
+                    Vm = "0"
                 End If
 
             End With
@@ -1161,8 +1159,8 @@ Anfügen:
                     .Cells(3).Value = Val(ss(i))
                     .Cells(5).Value = Val(ss(i + 1))
                     .Cells(4).Value = H0
-                    .Cells(6).Value = Vm
-                    .Cells(7).Value = Vloc
+                    .Cells(6).Value = CR
+                    .Cells(7).Value = Vm
                     .Cells(8).Value = MC
                 End With
             Next
