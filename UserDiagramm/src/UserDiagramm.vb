@@ -405,43 +405,43 @@ Partial Public Class UserDiagramm
     End Function
 
     Private Sub legInhalt(ByVal g As Graphics, ByVal leg As Legende)
-        Dim spalTex, spalLi As Single
+        Dim spalLi, spalTex As Single
         ' Text starts a quarter font height below the box top. i is half a font height, so lines
         ' and symbols sit on the text's middle.
         Dim acty As Single = leg.y + 0.25 * fnt.Height
         Dim i As Single = fnt.Height * 0.5
-        spalTex = leg.x + 3
+        spalLi = leg.x + 3
         ' The icon column runs from x + 3 to x + 28, and text starts at x + 30. This matches the
         ' 30 pixels MaxW adds to the width.
-        spalLi = leg.x + Legende.liSpace - 2
+        spalTex = leg.x + Legende.liSpace - 2
 
         For Each li As Legende.Item In leg.ItemList
-            g.DrawString(li.Text, fnt, Brushes.Black, spalLi + 2, acty)
+            g.DrawString(li.Text, fnt, Brushes.Black, spalTex + 2, acty)
             If li.Linie Then
                 Dim p As Pen
                 p = New Pen(li.LiFa)
                 p.Width = li.LiBr
                 p.DashStyle = li.LiStil
-                g.DrawLine(p, spalTex, acty + i, spalLi, acty + i)
+                g.DrawLine(p, spalLi, acty + i, spalTex, acty + i)
                 p.Dispose()
             End If
             If li.Symbol Then
                 Dim b As New SolidBrush(li.SyFa)
                 Select Case li.SySymbol
                     Case Daten.Symbol.Dreieck
-                        DrawDreieck(b, (spalTex + spalLi) / 2, acty + i, li.SyGro)
+                        DrawDreieck(b, (spalLi + spalTex) / 2, acty + i, li.SyGro)
                     Case Daten.Symbol.Kreis
-                        DrawKreis(b, (spalTex + spalLi) / 2, acty + i, li.SyGro)
+                        DrawKreis(b, (spalLi + spalTex) / 2, acty + i, li.SyGro)
                     Case Daten.Symbol.Quadrat
-                        DrawQuadrat(b, (spalTex + spalLi) / 2, acty + i, li.SyGro)
+                        DrawQuadrat(b, (spalLi + spalTex) / 2, acty + i, li.SyGro)
                     Case Daten.Symbol.Raute
-                        DrawRaute(b, (spalTex + spalLi) / 2, acty + i, li.SyGro)
+                        DrawRaute(b, (spalLi + spalTex) / 2, acty + i, li.SyGro)
                 End Select
                 b.Dispose()
             End If
             If li.Farbe Then
                 Dim p As New SolidBrush(li.Fa)
-                g.FillRectangle(p, spalTex, acty, spalLi - spalTex, 2 * i)
+                g.FillRectangle(p, spalLi, acty, spalTex - spalLi, 2 * i)
                 p.Dispose()
             End If
             acty += 1.5 * fnt.Height
