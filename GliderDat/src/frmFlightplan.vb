@@ -1004,27 +1004,27 @@ Anfügen:
             Exit Sub
         End If
 
-        Dim sar(0) As String
-        sar(0) = s
+        Dim Zeilen(0) As String
+        Zeilen(0) = s
 
         Do
             s = sr.ReadLine
             If s = "" Then Exit Do
-            ReDim Preserve sar(sar.Length)
-            sar(sar.Length - 1) = s
+            ReDim Preserve Zeilen(Zeilen.Length)
+            Zeilen(Zeilen.Length - 1) = s
         Loop
         sr.Close()
 
         With dgvFPL
             .Rows.Clear()
-            .RowCount = sar.Length
+            .RowCount = Zeilen.Length
             Dim i As Integer
             Dim z As Integer
-            For i = 0 To sar.Length - 1
-                s = sar(i)
+            For i = 0 To Zeilen.Length - 1
+                s = Zeilen(i)
                 ' Each row line needs at least 13 fields; a shorter one raises here without a
                 ' handler.
-                Dim sSpli() As String = s.Split(",".ToCharArray)
+                Dim Felder() As String = s.Split(",".ToCharArray)
 
                 For z = 0 To 12
                     If z <= 8 Then
@@ -1033,8 +1033,8 @@ Anfügen:
                         j = z + 6
                     End If
                     ' Numbers are stored as Val results, and other fields as text.
-                    If Not IsNumeric(sSpli(z)) Then .Rows(i).Cells(j).Value = sSpli(z) Else .Rows(i).Cells(j).Value = Val(sSpli(z))
-                    If z = 0 Then Call Zeilenfarbe(sSpli(z), i)
+                    If Not IsNumeric(Felder(z)) Then .Rows(i).Cells(j).Value = Felder(z) Else .Rows(i).Cells(j).Value = Val(Felder(z))
+                    If z = 0 Then Call Zeilenfarbe(Felder(z), i)
                 Next
             Next
         End With
